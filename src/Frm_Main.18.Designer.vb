@@ -1,0 +1,52 @@
+Partial Class Frm_Main
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents chk_Exterieur As System.Windows.Forms.CheckBox
+    Friend WithEvents chk_Legende As System.Windows.Forms.CheckBox
+    Friend WithEvents img_Comment As System.Windows.Forms.PictureBox
+    Friend WithEvents chk_InfoBulle As System.Windows.Forms.CheckBox
+    Friend WithEvents img_Shadow As System.Windows.Forms.PictureBox
+    Friend WithEvents chk_Axe As System.Windows.Forms.CheckBox
+    Friend WithEvents etq_Options As System.Windows.Forms.Label
+    Friend WithEvents Pan_Options As System.Windows.Forms.Panel
+    Friend WithEvents etq_ClipBoard As System.Windows.Forms.Label
+    Friend WithEvents Pan_ClipBoard As System.Windows.Forms.Panel
+    Friend WithEvents lnk_Export As System.Windows.Forms.LinkLabel
+    Friend WithEvents HelpProvider As System.Windows.Forms.HelpProvider
+    Friend WithEvents Pan_Composante As System.Windows.Forms.Panel
+    Friend WithEvents etq_Affichage As System.Windows.Forms.Label
+    Friend WithEvents chk_DispModuleB As System.Windows.Forms.CheckBox
+    Friend WithEvents chk_DispGlobal As System.Windows.Forms.CheckBox
+    Friend WithEvents chk_DispEOL As System.Windows.Forms.CheckBox
+    Friend WithEvents chk_DispTransport As System.Windows.Forms.CheckBox
+    Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents lnk_Imprimer As System.Windows.Forms.LinkLabel
+    Friend WithEvents PrintDialog1 As System.Windows.Forms.PrintDialog
+    Friend WithEvents PdiaMain As System.Windows.Forms.PrintDialog
+    Friend WithEvents PrintDoc As System.Drawing.Printing.PrintDocument
+    Friend WithEvents Pan_StructureBridge As System.Windows.Forms.Panel
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents etq_StructureBridgeConcrete As System.Windows.Forms.Label
+    Friend WithEvents etq_StructureBridgeSolutionB As System.Windows.Forms.Label
+    Friend WithEvents etq_StructureBridgeSolutionA As System.Windows.Forms.Label
+    Friend WithEvents etq_StructureBridgeSteel As System.Windows.Forms.Label
+    Friend WithEvents Pan_StructureBridgeSteelLabels As System.Windows.Forms.Panel
+    Friend WithEvents etq_StructureBridgeSteelORebar As System.Windows.Forms.Label
+    Friend WithEvents etq_StructureBridgeSteelOSections As System.Windows.Forms.Label
+    Friend WithEvents etq_StructureBridgeSteelEndPlates As System.Windows.Forms.Label
+    Friend WithEvents etq_StructureBridgeSteelStuds As System.Windows.Forms.Label
+    Friend WithEvents etq_StructureBridgeSteelProfile As System.Windows.Forms.Label
+    Friend WithEvents Pan_StructureBridgeSteelVariables1 As System.Windows.Forms.Panel
+    Friend WithEvents txt_StructureBridgeSteelORebarA As System.Windows.Forms.TextBox
+    Friend WithEvents txt_StructureBridgeSteelOSectionsA As System.Windows.Forms.TextBox
+    Friend WithEvents txt_StructureBridgeSteelEndPlatesA As System.Windows.Forms.TextBox
+    Friend WithEvents txt_StructureBridgeSteelStudsA As System.Windows.Forms.TextBox
+    Friend WithEvents txt_StructureBridgeSteelProfileA As System.Windows.Forms.TextBox
+    Friend WithEvents Pan_UnitsStructureBridgeSteel As System.Windows.Forms.Panel
+    Friend WithEvents etq_UnitsStructureBridgeSteelORebar As System.Windows.Forms.Label
+    Friend WithEvents etq_UnitsStructureBridgeSteelOSections As System.Windows.Forms.Label
+    Friend WithEvents etq_UnitsStructureBridgeSteelEndPlates As System.Windows.Forms.Label
+    Friend WithEvents etq_UnitsStructureBridgeStuds As System.Windows.Forms.Label
+    Friend WithEvents etq_UnitsStructureBridgeSteelProfile As System.Windows.Forms.Label
+    Friend WithEvents Pan_StructureBridgeSteelVariables2 As System.Windows.Forms.Panel
+End Class

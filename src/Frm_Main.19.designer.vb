@@ -1,0 +1,50 @@
+Partial Class Frm_Main
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents txt_StructureBridgeSteelORebarB As System.Windows.Forms.TextBox
+    Friend WithEvents txt_StructureBridgeSteelOSectionsB As System.Windows.Forms.TextBox
+    Friend WithEvents txt_StructureBridgeSteelEndPlatesB As System.Windows.Forms.TextBox
+    Friend WithEvents txt_StructureBridgeSteelStudsB As System.Windows.Forms.TextBox
+    Friend WithEvents txt_StructureBridgeSteelProfileB As System.Windows.Forms.TextBox
+    Friend WithEvents Pan_StructureBridgeConcreteLabels As System.Windows.Forms.Panel
+    Friend WithEvents etq_StructureBridgeConcArmatures As System.Windows.Forms.Label
+    Friend WithEvents etq_StructureBridgeConcGrade As System.Windows.Forms.Label
+    Friend WithEvents etq_StructureBridgeConcType As System.Windows.Forms.Label
+    Friend WithEvents Pan_StructureBridgeConcreteVariables1 As System.Windows.Forms.Panel
+    Friend WithEvents txt_StructureBridgeArmaturesA As System.Windows.Forms.TextBox
+    Friend WithEvents Pan_StructureBridgeConcreteVariables2 As System.Windows.Forms.Panel
+    Friend WithEvents txt_StructureBridgeArmaturesB As System.Windows.Forms.TextBox
+    Friend WithEvents Pan_UnitsStructureBridgeConcrete As System.Windows.Forms.Panel
+    Friend WithEvents etq_UnitsStructureBridgeConcreteArmatures As System.Windows.Forms.Label
+    Friend WithEvents Pan_StructureBridgeTotal As System.Windows.Forms.Panel
+    Friend WithEvents txt_StructureBridgeTotalB As System.Windows.Forms.TextBox
+    Friend WithEvents txt_StructureBridgeTotalA As System.Windows.Forms.TextBox
+    Friend WithEvents etq_UnitsStructureBridgeTotal As System.Windows.Forms.Label
+    Friend WithEvents etq_StructureBridgeTotal As System.Windows.Forms.Label
+    Friend WithEvents etq_NDC As System.Windows.Forms.Label
+    Friend WithEvents Pan_NdC As System.Windows.Forms.Panel
+    Friend WithEvents Vscroll_Post As System.Windows.Forms.VScrollBar
+    Friend WithEvents txt_FloorSteelMinDepthA As System.Windows.Forms.TextBox
+    Friend WithEvents etq_UnitsFloorSteelMinDepth As System.Windows.Forms.Label
+    Friend WithEvents txt_FloorSteelMinDepthB As System.Windows.Forms.TextBox
+    Friend WithEvents etq_FloorSteelMinDepth As System.Windows.Forms.Label
+    Friend WithEvents Pan_OptionsT As System.Windows.Forms.Panel
+    Friend WithEvents etq_OptionsT As System.Windows.Forms.Label
+    Friend WithEvents chk_FondColor As System.Windows.Forms.CheckBox
+    Friend WithEvents lst_type_ComboBox As System.Windows.Forms.ComboBox
+    Friend WithEvents Cmb_FTypeB As System.Windows.Forms.ComboBox
+    Friend WithEvents Cmb_FTypeA As System.Windows.Forms.ComboBox
+    Friend WithEvents Cmb_FGradeB As System.Windows.Forms.ComboBox
+    Friend WithEvents Cmb_FGradeA As System.Windows.Forms.ComboBox
+    Friend WithEvents Cmb_StructureGradeB As System.Windows.Forms.ComboBox
+    Friend WithEvents Cmb_StructureTypeB As System.Windows.Forms.ComboBox
+    Friend WithEvents Cmb_StructureGradeA As System.Windows.Forms.ComboBox
+    Friend WithEvents Cmb_StructureTypeA As System.Windows.Forms.ComboBox
+    Friend WithEvents Pan_StructureWoodLabels As System.Windows.Forms.Panel
+    Friend WithEvents etq_StructureWoodColumns As System.Windows.Forms.Label
+    Friend WithEvents etq_StructureWoodBeams As System.Windows.Forms.Label
+    Friend WithEvents etq_StructureWood As System.Windows.Forms.Label
+    Friend WithEvents Pan_UnitsStructureWood As System.Windows.Forms.Panel
+    Friend WithEvents etq_UnitsStructureWoodColumns As System.Windows.Forms.Label
+    Friend WithEvents etq_UnitsStructureWoodBeams As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,57 @@
+Partial Class Frm_Main
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents etq_coolingEfficiency As System.Windows.Forms.Label
+    Friend WithEvents etq_heatingtype As System.Windows.Forms.Label
+    Friend WithEvents etq_heatingEfficiency As System.Windows.Forms.Label
+    Friend WithEvents etq_DHWtype As System.Windows.Forms.Label
+    Friend WithEvents etq_DHWEfficiency As System.Windows.Forms.Label
+    Friend WithEvents cmb_OpeningType As System.Windows.Forms.ComboBox
+    Friend WithEvents txt_Ufloorunconditionedarea As System.Windows.Forms.TextBox
+    Friend WithEvents etq_OpeningType As System.Windows.Forms.Label
+    Friend WithEvents etq_WallType As System.Windows.Forms.Label
+    Friend WithEvents cmb_ShadingColor As System.Windows.Forms.ComboBox
+    Friend WithEvents cmb_ShutterType As System.Windows.Forms.ComboBox
+    Friend WithEvents cmb_ShadingType As System.Windows.Forms.ComboBox
+    Friend WithEvents etq_deltaRlow As System.Windows.Forms.Label
+    Friend WithEvents etq_shadingDevice As System.Windows.Forms.Label
+    Friend WithEvents cmb_Color As System.Windows.Forms.ComboBox
+    Friend WithEvents cmb_DefaultRse As System.Windows.Forms.ComboBox
+    Friend WithEvents etq_Color As System.Windows.Forms.Label
+    Friend WithEvents etq_DefaultRse As System.Windows.Forms.Label
+    Friend WithEvents Pan_SlabonGroundFloorUnit As System.Windows.Forms.Panel
+    Friend WithEvents Pan_SlabonGroundFloorVariables As System.Windows.Forms.Panel
+    Friend WithEvents Pan_SlabonGroundFloorLabel As System.Windows.Forms.Panel
+    Friend WithEvents Pan_BasementUnit As System.Windows.Forms.Panel
+    Friend WithEvents Label40 As System.Windows.Forms.Label
+    Friend WithEvents Label41 As System.Windows.Forms.Label
+    Friend WithEvents Pan_SuspendedUnit As System.Windows.Forms.Panel
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents Label35 As System.Windows.Forms.Label
+    Friend WithEvents Label39 As System.Windows.Forms.Label
+    Friend WithEvents Pan_BasementVariables As System.Windows.Forms.Panel
+    Friend WithEvents txt_hz As System.Windows.Forms.TextBox
+    Friend WithEvents txt_hbase As System.Windows.Forms.TextBox
+    Friend WithEvents Pan_BasementLabel As System.Windows.Forms.Panel
+    Friend WithEvents etq_hz As System.Windows.Forms.Label
+    Friend WithEvents etq_hbase As System.Windows.Forms.Label
+    Friend WithEvents Pan_SuspendedVariables As System.Windows.Forms.Panel
+    Friend WithEvents txt_wavgspeed As System.Windows.Forms.TextBox
+    Friend WithEvents txt_Awind As System.Windows.Forms.TextBox
+    Friend WithEvents txt_hsusp As System.Windows.Forms.TextBox
+    Friend WithEvents Pan_SuspendedLabel As System.Windows.Forms.Panel
+    Friend WithEvents etq_wavgspeed As System.Windows.Forms.Label
+    Friend WithEvents etq_Awind As System.Windows.Forms.Label
+    Friend WithEvents etq_hsusp As System.Windows.Forms.Label
+    Friend WithEvents Label31 As System.Windows.Forms.Label
+    Friend WithEvents cmb_heated As System.Windows.Forms.ComboBox
+    Friend WithEvents cmb_insulation As System.Windows.Forms.ComboBox
+    Friend WithEvents etq_insulation As System.Windows.Forms.Label
+    Friend WithEvents etq_heated As System.Windows.Forms.Label
+    Friend WithEvents etq_IndoorConditions As System.Windows.Forms.Label
+    Friend WithEvents Pan_IndorConditionsUnit As System.Windows.Forms.Panel
+    Friend WithEvents Label45 As System.Windows.Forms.Label
+    Friend WithEvents Label46 As System.Windows.Forms.Label
+    Friend WithEvents Label52 As System.Windows.Forms.Label
+    Friend WithEvents Pan_IndorConditionsVariables As System.Windows.Forms.Panel
+End Class

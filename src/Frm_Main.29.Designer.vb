@@ -1,0 +1,51 @@
+Partial Class Frm_Main
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents txt_nC As System.Windows.Forms.TextBox
+    Friend WithEvents txt_nH As System.Windows.Forms.TextBox
+    Friend WithEvents txt_thetaIntC As System.Windows.Forms.TextBox
+    Friend WithEvents Pan_IndorConditionsLabel As System.Windows.Forms.Panel
+    Friend WithEvents etq_thetaIntH As System.Windows.Forms.Label
+    Friend WithEvents etq_nC As System.Windows.Forms.Label
+    Friend WithEvents etq_nH As System.Windows.Forms.Label
+    Friend WithEvents etq_thetaIntC As System.Windows.Forms.Label
+    Friend WithEvents Label57 As System.Windows.Forms.Label
+    Friend WithEvents txt_thetaIntH As System.Windows.Forms.TextBox
+    Friend WithEvents Label54 As System.Windows.Forms.Label
+    Friend WithEvents Label53 As System.Windows.Forms.Label
+    Friend WithEvents Label58 As System.Windows.Forms.Label
+    Friend WithEvents etq_UnitsArea As System.Windows.Forms.Label
+    Friend WithEvents etq_UnitsDefaultArea As System.Windows.Forms.Label
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents Label30 As System.Windows.Forms.Label
+    Friend WithEvents Label49 As System.Windows.Forms.Label
+    Friend WithEvents Btn_UsePhaseFloor As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Btn_UsePhaseRoof As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Pan_UsePhaseRoof As System.Windows.Forms.Panel
+    Friend WithEvents Label150 As System.Windows.Forms.Label
+    Friend WithEvents Pan_UsePhaseFloor As System.Windows.Forms.Panel
+    Friend WithEvents Label256 As System.Windows.Forms.Label
+    Friend WithEvents etq_FacadeGeometry As System.Windows.Forms.Label
+    Friend WithEvents Check_Expert As System.Windows.Forms.CheckBox
+    Friend WithEvents Cmb_MacroRoof As System.Windows.Forms.ComboBox
+    Friend WithEvents etq_MacroRoof As System.Windows.Forms.Label
+    Friend WithEvents Pan_RoofExpertUnit As System.Windows.Forms.Panel
+    Friend WithEvents Pan_RoofExpertLabel As System.Windows.Forms.Panel
+    Friend WithEvents Pan_RoofExpertVariables As System.Windows.Forms.Panel
+    Friend WithEvents etq_RoofExpert As System.Windows.Forms.Label
+    Friend WithEvents etq_GroundFloorExpert As System.Windows.Forms.Label
+    Friend WithEvents Pan_GroundFloorExpertUnit As System.Windows.Forms.Panel
+    Friend WithEvents Pan_GroundFloorExpertVariables As System.Windows.Forms.Panel
+    Friend WithEvents Pan_GroundFloorExpertLabel As System.Windows.Forms.Panel
+    Friend WithEvents cmb_BuildingType As System.Windows.Forms.ComboBox
+    Friend WithEvents etq_BuildingType As System.Windows.Forms.Label
+    Friend WithEvents txt_Rsh As System.Windows.Forms.TextBox
+    Friend WithEvents etq_Rsh As System.Windows.Forms.Label
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents txt_ConcreteFloorThickness As System.Windows.Forms.TextBox
+    Friend WithEvents txt_ConcreteFloorSteel As System.Windows.Forms.TextBox
+    Friend WithEvents etq_ConcreteFloorSteel As System.Windows.Forms.Label
+    Friend WithEvents etq_ConcreteFloorThickness As System.Windows.Forms.Label
+    Friend WithEvents Label34 As System.Windows.Forms.Label
+End Class

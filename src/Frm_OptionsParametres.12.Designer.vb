@@ -1,0 +1,51 @@
+Partial Class Frm_OptionsParametres
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents etq_German As System.Windows.Forms.Label
+    Friend WithEvents etq_Global As System.Windows.Forms.Label
+    Friend WithEvents etq_Swiss As System.Windows.Forms.Label
+    Friend WithEvents Pan_Global As System.Windows.Forms.Panel
+    Friend WithEvents etq_GLOValueScrapWorldsteel As System.Windows.Forms.Label
+    Friend WithEvents Text_GLOValueScrapWorldsteel As System.Windows.Forms.TextBox
+    Friend WithEvents etq_GLOSteelRebar As System.Windows.Forms.Label
+    Friend WithEvents Text_GLOSteelRebar As System.Windows.Forms.TextBox
+    Friend WithEvents Pan_European As System.Windows.Forms.Panel
+    Friend WithEvents Text_AverageEuropeanTransportationSteel As System.Windows.Forms.TextBox
+    Friend WithEvents etq_AverageEuropeanTransportationSteel As System.Windows.Forms.Label
+    Friend WithEvents etq_RERArticulatedLorryTransport As System.Windows.Forms.Label
+    Friend WithEvents Text_RERArticulatedLorryTransport As System.Windows.Forms.TextBox
+    Friend WithEvents etq_EU_27ElectricityGridMix As System.Windows.Forms.Label
+    Friend WithEvents Text_EU_27ElectricityGridMix As System.Windows.Forms.TextBox
+    Friend WithEvents etq_EU_27LandfillWoodProducts As System.Windows.Forms.Label
+    Friend WithEvents Text_EU_27LandfillWoodProducts As System.Windows.Forms.TextBox
+    Friend WithEvents etq_EU_27WasteIncinerationWood As System.Windows.Forms.Label
+    Friend WithEvents Text_EU_27WasteIncinerationWood As System.Windows.Forms.TextBox
+    Friend WithEvents etq_RERLandfillInertMatter As System.Windows.Forms.Label
+    Friend WithEvents Text_RERLandfillInertMatter As System.Windows.Forms.TextBox
+    Friend WithEvents etq_RERSteelHotDipGalvanizedWorldsteel As System.Windows.Forms.Label
+    Friend WithEvents Text_RERSteelHotDipGalvanizedWorldsteel As System.Windows.Forms.TextBox
+    Friend WithEvents etq_RERSteelSections As System.Windows.Forms.Label
+    Friend WithEvents Text_RERSteelSections As System.Windows.Forms.TextBox
+    Friend WithEvents etq_RERSteelPlate As System.Windows.Forms.Label
+    Friend WithEvents Text_RERSteelPlate As System.Windows.Forms.TextBox
+    Friend WithEvents etq_DEConcreteC30_37PE As System.Windows.Forms.Label
+    Friend WithEvents Text_DEGluedLaminatedTimberPE As System.Windows.Forms.TextBox
+    Friend WithEvents Text_DEConcreteC30_37PE As System.Windows.Forms.TextBox
+    Friend WithEvents Text_DEConcreteC20_25PE As System.Windows.Forms.TextBox
+    Friend WithEvents etq_DEConcreteC20_25PE As System.Windows.Forms.Label
+    Friend WithEvents etq_DEGluedLaminatedTimberPE As System.Windows.Forms.Label
+    Friend WithEvents Pan_German As System.Windows.Forms.Panel
+    Friend WithEvents Pan_Swiss As System.Windows.Forms.Panel
+    Friend WithEvents etq_CHGravelUnspecified As System.Windows.Forms.Label
+    Friend WithEvents Text_CHGravelUnspecified As System.Windows.Forms.TextBox
+    Friend WithEvents etq_CHDisposalBuildingReinforcementSteelPlant As System.Windows.Forms.Label
+    Friend WithEvents Text_CHDisposalBuildingReinforcementSteelPlant As System.Windows.Forms.TextBox
+    Friend WithEvents etq_CHDisposalBuildingConcretePlant As System.Windows.Forms.Label
+    Friend WithEvents Text_CHDisposalBuildingConcretePlant As System.Windows.Forms.TextBox
+    Friend WithEvents etq_CHDisposalConcrete As System.Windows.Forms.Label
+    Friend WithEvents Text_CHDisposalConcrete As System.Windows.Forms.TextBox
+    Friend WithEvents etq_CHDisposalBuildingReinforcementSteelDisposal As System.Windows.Forms.Label
+    Friend WithEvents Text_CHDisposalBuildingReinforcementSteelDisposal As System.Windows.Forms.TextBox
+    Friend WithEvents etq_CHDisposalBuildingConcrete As System.Windows.Forms.Label
+    Friend WithEvents Text_CHDisposalBuildingConcrete As System.Windows.Forms.TextBox
+End Class

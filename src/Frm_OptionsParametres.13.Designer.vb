@@ -1,0 +1,54 @@
+Partial Class Frm_OptionsParametres
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents etq_CHDisposalInertMaterial As System.Windows.Forms.Label
+    Friend WithEvents Text_CHDisposalInertMaterial As System.Windows.Forms.TextBox
+    Friend WithEvents Pan_Other As System.Windows.Forms.Panel
+    Friend WithEvents etq_TransportConcreteTruck As System.Windows.Forms.Label
+    Friend WithEvents text_TransportConcreteTruck As System.Windows.Forms.TextBox
+    Friend WithEvents etq_TransportTrain As System.Windows.Forms.Label
+    Friend WithEvents Text_TransportTrain As System.Windows.Forms.TextBox
+    Friend WithEvents etq_CorrLCIA As System.Windows.Forms.Label
+    Friend WithEvents Text_CorrLCIA As System.Windows.Forms.TextBox
+    Friend WithEvents etq_CreditWasteIncineration As System.Windows.Forms.Label
+    Friend WithEvents Text_CreditWasteIncineration As System.Windows.Forms.TextBox
+    Friend WithEvents etq_SteelBuildingDemolitionImpact As System.Windows.Forms.Label
+    Friend WithEvents Text_SteelBuildingDemolitionImpact As System.Windows.Forms.TextBox
+    Friend WithEvents Pan_Scrap As System.Windows.Forms.Panel
+    Friend WithEvents etq_GLOSteelRebarScrapInput As System.Windows.Forms.Label
+    Friend WithEvents Text_GLOSteelRebarScrapInput As System.Windows.Forms.TextBox
+    Friend WithEvents etq_RERSteelHotDipGalvanizedWorldsteelScrapInput As System.Windows.Forms.Label
+    Friend WithEvents Text_RERSteelHotDipGalvanizedWorldsteelScrapInput As System.Windows.Forms.TextBox
+    Friend WithEvents etq_RERSteelSectionsScrapInput As System.Windows.Forms.Label
+    Friend WithEvents Text_RERSteelSectionsScrapInput As System.Windows.Forms.TextBox
+    Friend WithEvents etq_RERSteelPlateScrapInput As System.Windows.Forms.Label
+    Friend WithEvents Text_RERSteelPlateScrapInput As System.Windows.Forms.TextBox
+    Friend WithEvents etq_ElectricityOutputRecovery As System.Windows.Forms.Label
+    Friend WithEvents Text_ElectricityOutputRecovery As System.Windows.Forms.TextBox
+    Friend WithEvents ListBox1 As System.Windows.Forms.ListBox
+    Friend WithEvents Pan_Gen As System.Windows.Forms.Panel
+    Friend WithEvents etq_ConcreteRho As System.Windows.Forms.Label
+    Friend WithEvents Text_ConcreteRho As System.Windows.Forms.TextBox
+    Friend WithEvents etq_RatioSteelLosses As System.Windows.Forms.Label
+    Friend WithEvents Text_RatioSteelLosses As System.Windows.Forms.TextBox
+    Friend WithEvents etq_Gen As System.Windows.Forms.Label
+    Friend WithEvents etq_Recycl As System.Windows.Forms.Label
+    Friend WithEvents Pan_RecyclingValorisation As System.Windows.Forms.Panel
+    Friend WithEvents Text_IncWood As System.Windows.Forms.TextBox
+    Friend WithEvents etq_IncWood As System.Windows.Forms.Label
+    Friend WithEvents etq_ValStruc As System.Windows.Forms.Label
+    Friend WithEvents Text_ValStruc As System.Windows.Forms.TextBox
+    Friend WithEvents etq_ValFloors As System.Windows.Forms.Label
+    Friend WithEvents Text_ValFloors As System.Windows.Forms.TextBox
+    Friend WithEvents etq_RecyPlate As System.Windows.Forms.Label
+    Friend WithEvents Text_RecyPlate As System.Windows.Forms.TextBox
+    Friend WithEvents etq_RecyStuds As System.Windows.Forms.Label
+    Friend WithEvents Text_RecyStuds As System.Windows.Forms.TextBox
+    Friend WithEvents etq_ReuseBeam As System.Windows.Forms.Label
+    Friend WithEvents Text_ReuseBeam As System.Windows.Forms.TextBox
+    Friend WithEvents etq_RecyBeam As System.Windows.Forms.Label
+    Friend WithEvents Text_RecyBeam As System.Windows.Forms.TextBox
+    Friend WithEvents etq_RecyDeck As System.Windows.Forms.Label
+    Friend WithEvents Text_RecyDeck As System.Windows.Forms.TextBox
+    Friend WithEvents etq_RecyReinf As System.Windows.Forms.Label
+End Class
