@@ -98,7 +98,7 @@ Public Class Class_Location
 
     Public Shared Function Liste(ListeLoc As List(Of Class_Location)) As List(Of String)
         Dim List As New List(Of String)
-        For Each Loc In ListeLoc
+        For Each Loc As Class_Location In ListeLoc
             List.Add(Loc.Location)
         Next
         Return List

@@ -180,7 +180,7 @@ Partial Public Class Cls_Structure
                                     Case Is = "Hfloorceiling" : UsePhase.Data.hfloorceiling = TraiteReal(Valeurs(2))
                                     Case Is = "UsePhaseON" : UsePhaseON = CBool(Valeurs(2))
                                     Case Is = "Location" : UsePhase.Data.Location = Class_Location.Element(UsePhase.Data.ListeLocation, Valeurs(2))
-                                        tabStructures(0).UsePhase.Data.GetConstant(tabStructures(0).UsePhase.Data.Location.GeigerClimat, tabStructures(0).UsePhase.Data.ShadingType)
+                                        UsePhase.Data.GetConstant(UsePhase.Data.Location.GeigerClimat, UsePhase.Data.ShadingType)
                                     Case Is = "BuildingType" : UsePhase.Data.Building = [Enum].Parse(UsePhase.Data.Building.GetType, Valeurs(2))
                                     Case Is = "Aext_floor" : UsePhase.Data.Aext_floor = TraiteReal(Valeurs(2))
                                     Case Is = "Aroof" : UsePhase.Data.Aroof = TraiteReal(Valeurs(2))

@@ -147,6 +147,17 @@ Public Enum Enu_PhaseEOLBeton As Integer
     Additional = 5
 End Enum
 
+''' <summary>
+''' The four sides of the building, as indexes 1 to 4 of Alat, Fwall_sh, Fglazing_sh and of the
+''' (12, 4) arrays of Class_Location.
+''' </summary>
+Public Enum Enu_Sides As Integer
+    Nord = 1
+    Est = 2
+    Sud = 3
+    Ouest = 4
+End Enum
+
 Public Enum Enu_Start As Integer
     OpenProject = 0
     NewProject = 1
@@ -251,6 +262,18 @@ Public Enum GeigerClimate As Integer
     Cfb = 2
     Dfb = 3
     Dfc = 4
+End Enum
+
+''' <summary>
+''' Result codes of ValideSaisieTextBoxForm.
+''' </summary>
+Public Enum ValRet As Integer
+    OK = 0
+    Vide = -1
+    NonNumerique = -2
+    InfMin = -3
+    SupMax = -4
+    NonEntier = -5
 End Enum
 
 Public Structure struc_Affichage

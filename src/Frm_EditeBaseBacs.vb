@@ -778,7 +778,18 @@ Public Class Frm_EditeBaseBacs
     End Sub
 
     Private Sub MnuAddBac_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnuAddBac.Click
-
+        ' The new sheet of the shown type takes the first "Sheet n" that is neither a key nor a
+        ' label yet, with one thickness of 0.75 mm, then is edited in the grid like the others.
+        Dim ii As Integer = 1
+        While MyBacs.ContainsKey("Sheet " & ii) Or MyBacs.Values.Any(Function(b) b.Label = "Sheet " & ii)
+            ii += 1
+        End While
+        MyBacs.Add("Sheet " & ii, New Cls_Bac(AffType, "Sheet " & ii, 0.00075, 0, 0, 0))
+        ReInitCartoBacs()
+        ReInitIndex()
+        PrepareAffichage(AffType)
+        Pan_Work.Invalidate()
+        lModif = True
     End Sub
 
     Private Sub MnuDeleteEp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnuDeleteEp.Click

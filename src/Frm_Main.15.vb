@@ -576,16 +576,16 @@ Partial Public Class Frm_Main
                 If lAffMsg Then
                     If lValMax And Not lValMin Then
                         AddMessageErreur(MessageErreur, RemplaceDollar(strValInf, _
-                                            GetStringInUnit(ValMax, TypeVar, nbSign, nbDigit) & Unite))
+                                            GetStringInUnit(ValMax, TypeVar, nbSign, nbDigit, False) & Unite))
                         AfficheMessageErreur(strInfo, MessageErreur)
                     ElseIf lValMin And Not lValMax Then
                         AddMessageErreur(MessageErreur, RemplaceDollar(strValSup, _
-                                           GetStringInUnit(ValMin, TypeVar, nbSign, nbDigit) & Unite))
+                                           GetStringInUnit(ValMin, TypeVar, nbSign, nbDigit, False) & Unite))
                         AfficheMessageErreur(strInfo, MessageErreur)
                     ElseIf lValMax And lValMin Then
                         AddMessageErreur(MessageErreur, RemplaceDollar(RemplaceDollar(strValEntre, _
-                                            GetStringInUnit(ValMin, TypeVar, nbSign, nbDigit) & Unite), _
-                                            GetStringInUnit(ValMax, TypeVar, nbSign, nbDigit) & Unite))
+                                            GetStringInUnit(ValMin, TypeVar, nbSign, nbDigit, False) & Unite), _
+                                            GetStringInUnit(ValMax, TypeVar, nbSign, nbDigit, False) & Unite))
                         AfficheMessageErreur(strInfo, MessageErreur)
                     End If
                 End If

@@ -302,6 +302,7 @@ Partial Public Class Frm_Main
                     e.Graphics.DrawImage(MyBitMap, MyPoint)
 
                     GenereGrapheRadial(1, MyGraphique)
+                    MyStream = New MemoryStream
                     MyGraphique.Graph.SaveImage(MyStream, System.Drawing.Imaging.ImageFormat.Bmp)
                     MyBitMap = New Bitmap(MyStream)
                     MyPoint = New Point(CInt(0.05 * wPh), CInt(hPh / 2))

@@ -234,25 +234,25 @@ Partial Public Class Frm_Main
         txt_FglazingE.Visible = lVis
         txt_FglazingW.Visible = lVis
 
-        txt_FwallW.Text = tabStructures(0).UsePhase.Data.Fwall_sh(GEnum.West)
-        txt_AlatopeningW.Text = tabStructures(0).UsePhase.Data.AlatPercentage_opening(GEnum.West)
-        txt_FglazingW.Text = tabStructures(0).UsePhase.Data.Fglazing_sh(GEnum.West)
-        txt_AlatW.Text = tabStructures(0).UsePhase.Data.Alat(GEnum.West)
+        txt_FwallW.Text = tabStructures(0).UsePhase.Data.Fwall_sh(Enu_Sides.Ouest)
+        txt_AlatopeningW.Text = tabStructures(0).UsePhase.Data.AlatPercentage_opening(Enu_Sides.Ouest)
+        txt_FglazingW.Text = tabStructures(0).UsePhase.Data.Fglazing_sh(Enu_Sides.Ouest)
+        txt_AlatW.Text = tabStructures(0).UsePhase.Data.Alat(Enu_Sides.Ouest)
 
-        txt_FwallS.Text = tabStructures(0).UsePhase.Data.Fwall_sh(GEnum.South)
-        txt_AlatopeningS.Text = tabStructures(0).UsePhase.Data.AlatPercentage_opening(GEnum.South)
-        txt_FglazingS.Text = tabStructures(0).UsePhase.Data.Fglazing_sh(GEnum.South)
-        txt_AlatS.Text = tabStructures(0).UsePhase.Data.Alat(GEnum.South)
+        txt_FwallS.Text = tabStructures(0).UsePhase.Data.Fwall_sh(Enu_Sides.Sud)
+        txt_AlatopeningS.Text = tabStructures(0).UsePhase.Data.AlatPercentage_opening(Enu_Sides.Sud)
+        txt_FglazingS.Text = tabStructures(0).UsePhase.Data.Fglazing_sh(Enu_Sides.Sud)
+        txt_AlatS.Text = tabStructures(0).UsePhase.Data.Alat(Enu_Sides.Sud)
 
-        txt_FwallE.Text = tabStructures(0).UsePhase.Data.Fwall_sh(GEnum.East)
-        txt_AlatopeningE.Text = tabStructures(0).UsePhase.Data.AlatPercentage_opening(GEnum.East)
-        txt_FglazingE.Text = tabStructures(0).UsePhase.Data.Fglazing_sh(GEnum.East)
-        txt_AlatE.Text = tabStructures(0).UsePhase.Data.Alat(GEnum.East)
+        txt_FwallE.Text = tabStructures(0).UsePhase.Data.Fwall_sh(Enu_Sides.Est)
+        txt_AlatopeningE.Text = tabStructures(0).UsePhase.Data.AlatPercentage_opening(Enu_Sides.Est)
+        txt_FglazingE.Text = tabStructures(0).UsePhase.Data.Fglazing_sh(Enu_Sides.Est)
+        txt_AlatE.Text = tabStructures(0).UsePhase.Data.Alat(Enu_Sides.Est)
 
-        txt_FwallN.Text = tabStructures(0).UsePhase.Data.Fwall_sh(GEnum.North)
-        txt_AlatopeningN.Text = tabStructures(0).UsePhase.Data.AlatPercentage_opening(GEnum.North)
-        txt_FglazingN.Text = tabStructures(0).UsePhase.Data.Fglazing_sh(GEnum.North)
-        txt_AlatN.Text = tabStructures(0).UsePhase.Data.Alat(GEnum.North)
+        txt_FwallN.Text = tabStructures(0).UsePhase.Data.Fwall_sh(Enu_Sides.Nord)
+        txt_AlatopeningN.Text = tabStructures(0).UsePhase.Data.AlatPercentage_opening(Enu_Sides.Nord)
+        txt_FglazingN.Text = tabStructures(0).UsePhase.Data.Fglazing_sh(Enu_Sides.Nord)
+        txt_AlatN.Text = tabStructures(0).UsePhase.Data.Alat(Enu_Sides.Nord)
 
         ' The lateral areas can be edited only when lVis is True.
         PutReadOnly(txt_AlatN, Not lVis)

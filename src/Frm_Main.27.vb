@@ -89,7 +89,7 @@ Partial Public Class Frm_Main
             Select Case sender.name
                 Case txt_NbDayWorkingheating.Name
                     tabStructures(0).UsePhase.Data.NbDayworking_heating = DataValue
-                Case txt_NbDayWorkingheating.Name
+                Case txt_NbDayWorkingcooling.Name
                     tabStructures(0).UsePhase.Data.NbDayworking_cooling = DataValue
             End Select
             ' EstModifiee is called only after a value has been stored, never for rejected input.

@@ -61,6 +61,15 @@ Partial Public Class Frm_Main
     Private Const RHOMINI As Double = 0 ' masse volumique mini
     Private Const SURFMINI As Double = 0 'surface minimale
     Private Const DISTMINI As Double = 0 'distance minimale
+    ''' <summary>
+    ''' Code of a valid entry returned by ValideSaisieTextBoxForm.
+    ''' </summary>
+    Private Const CODEOK As Integer = 0
+    ''' <summary>
+    ''' The average steel transport distance row is not in use: its boxes are read-only and
+    ''' nothing fills them.
+    ''' </summary>
+    Private Const UseSteelAverageDistance As Boolean = False
 
     ''' <summary>
     ''' The four values 20, 400, 500 and 600 differ. Two contexts given the same value could not be

@@ -324,6 +324,7 @@ Partial Public Class Frm_OptionsParametres
                     '//pour la solution recalculée
                     Transfer(iSol)
                 Next
+                TransfertSaisie(Constantes)
 
                 ' Group states are recorded on every close path, including Cancel. If ValideSaisie
                 ' returns False, the form stays open and nothing is recorded.

@@ -90,7 +90,12 @@ Module Mod_Declarations
     ''' </summary>
     Public Const RAPPORTA4 As Single = 99 / 70
 
-    Public ClePos As New Dictionary(Of PositionTexteInCell, String)
+    ''' <summary>
+    ''' Alignment codes written in the report's CELL/CELF lines and read back by Cls_Rapport.
+    ''' </summary>
+    Public ClePos As New Dictionary(Of PositionTexteInCell, String) From {
+        {PositionTexteInCell.Centre, "C"}, {PositionTexteInCell.Gauche, "G"},
+        {PositionTexteInCell.Droite, "D"}, {PositionTexteInCell.CentreBas, "CB"}}
 
     Public RepLogiciel As strucRepLogiciel
     Public FileLogiciel As strucFilesLogiciel
@@ -451,6 +456,15 @@ Module Mod_Declarations
         Gauche
         Droite
         CentreBas
+    End Enum
+
+    ''' <summary>
+    ''' Report text colours: the markup \0, \1, \2 selects them by value (see Cls_Rapport).
+    ''' </summary>
+    Public Enum enumCouleur
+        Noir = 0
+        Orange = 1
+        Bleu = 2
     End Enum
 #End Region
 

@@ -33,6 +33,11 @@ Module Mod_Dessins
   ''' is drawn, or the lookup throws.
   ''' </summary>
   Public strResPhase As Dictionary(Of Enu_Phase, String)
+  ''' <summary>
+  ''' Legend row pitch factor (rows are KAVA * 15 pixels apart). Kept here so that the report,
+  ''' drawn without a main window, does not need Frm_Main.
+  ''' </summary>
+  Private Const KAVA As Single = 1.2F
 #End Region
 
 #Region "GraphiqueRadial"
@@ -770,6 +775,86 @@ Module Mod_Dessins
 
   End Sub
 
+#Region "Primitives"
+  Public Enum VerticalAlignement
+    Top
+    Middle
+    Bottom
+  End Enum
+
+  ''' <summary>
+  ''' Maps the world box [xMin, xMin + dx] x [yMin, yMin + dy] into the screen box of wEcran x hEcran
+  ''' pixels at (xLeft, yTop), y growing upward. A margin is kept on each side: 10% on the left for
+  ''' the axis values, 4% on the right and 3% at top and bottom for the value labels.
+  ''' </summary>
+  Public Sub ParametresAffichage(ByRef P As struc_Affichage, ByVal xMin As Double, ByVal yMin As Double, ByVal dx As Double, ByVal dy As Double, _
+                                 ByVal wEcran As Double, ByVal hEcran As Double, ByVal xLeft As Double, ByVal yTop As Double)
+    P.XpMin = xMin
+    P.YpMin = yMin
+    P.CRed = 0.86 * wEcran / dx
+    P.CRedY = 0.94 * hEcran / dy
+    P.uOri = xLeft + 0.1 * wEcran
+    P.vOri = yTop + 0.97 * hEcran
+  End Sub
+
+  Public Function xEcran(ByVal P As struc_Affichage, ByVal x As Double) As Single
+    Return P.uOri + (x - P.XpMin) * P.CRed
+  End Function
+
+  Public Function yEcran(ByVal P As struc_Affichage, ByVal y As Double) As Single
+    Return P.vOri - (y - P.YpMin) * P.CRedY
+  End Function
+
+  Public Sub AddLigne(ByVal MyGr As System.Drawing.Graphics, ByVal x1 As Double, ByVal y1 As Double, ByVal x2 As Double, ByVal y2 As Double, ByVal P As struc_Affichage)
+    AddLigne(MyGr, Pens.Black, x1, y1, x2, y2, P)
+  End Sub
+
+  Public Sub AddLigne(ByVal MyGr As System.Drawing.Graphics, ByVal Crayon As Pen, ByVal x1 As Double, ByVal y1 As Double, ByVal x2 As Double, ByVal y2 As Double, ByVal P As struc_Affichage)
+    MyGr.DrawLine(Crayon, xEcran(P, x1), yEcran(P, y1), xEcran(P, x2), yEcran(P, y2))
+  End Sub
+
+  ''' <summary>
+  ''' The point (x, y) is the anchor of the text: alignH tells which side of the text it is on
+  ''' (Left: the text starts there), alignV likewise (Bottom: the text stands above it).
+  ''' </summary>
+  Private Function RectangleTexte(ByVal MyGr As System.Drawing.Graphics, ByVal Texte As String, ByVal MyFont As Font, ByVal x As Double, ByVal y As Double, ByVal P As struc_Affichage, _
+                                 ByVal alignH As HorizontalAlignment, ByVal alignV As VerticalAlignement) As RectangleF
+    Dim Sz As SizeF = MyGr.MeasureString(Texte, MyFont)
+    Dim xT As Single = xEcran(P, x), yT As Single = yEcran(P, y)
+    If alignH = HorizontalAlignment.Right Then xT -= Sz.Width
+    If alignH = HorizontalAlignment.Center Then xT -= Sz.Width / 2
+    If alignV = VerticalAlignement.Bottom Then yT -= Sz.Height
+    If alignV = VerticalAlignement.Middle Then yT -= Sz.Height / 2
+    Return New RectangleF(xT, yT, Sz.Width, Sz.Height)
+  End Function
+
+  Public Sub AddTexte(ByVal MyGr As System.Drawing.Graphics, ByVal Pinceau As Brush, ByVal Texte As String, ByVal MyFont As Font, ByVal x As Double, ByVal y As Double, ByVal P As struc_Affichage, _
+                      ByVal alignH As HorizontalAlignment, ByVal alignV As VerticalAlignement)
+    MyGr.DrawString(Texte, MyFont, Pinceau, RectangleTexte(MyGr, Texte, MyFont, x, y, P, alignH, alignV).Location)
+  End Sub
+
+  Public Sub AddTexteFond(ByVal MyGr As System.Drawing.Graphics, ByVal Pinceau As Brush, ByVal Texte As String, ByVal MyFont As Font, ByVal x As Double, ByVal y As Double, ByVal P As struc_Affichage, _
+                          ByVal alignH As HorizontalAlignment, ByVal alignV As VerticalAlignement, ByVal Fond As Brush, ByVal Cadre As Pen)
+    Dim R As RectangleF = RectangleTexte(MyGr, Texte, MyFont, x, y, P, alignH, alignV)
+    MyGr.FillRectangle(Fond, R)
+    MyGr.DrawRectangle(Cadre, R.X, R.Y, R.Width, R.Height)
+    MyGr.DrawString(Texte, MyFont, Pinceau, R.Location)
+  End Sub
+
+  ''' <summary>
+  ''' The corners may come in any order (a negative bar gives y2 &lt; y1).
+  ''' </summary>
+  Public Sub AddRectanglePlein(ByVal MyGr As System.Drawing.Graphics, ByVal Couleur As Color, ByVal x1 As Double, ByVal y1 As Double, ByVal x2 As Double, ByVal y2 As Double, _
+                               ByVal P As struc_Affichage, ByVal lBordure As Boolean)
+    Dim xa As Single = Math.Min(xEcran(P, x1), xEcran(P, x2)), ya As Single = Math.Min(yEcran(P, y1), yEcran(P, y2))
+    Dim w As Single = Math.Abs(xEcran(P, x2) - xEcran(P, x1)), h As Single = Math.Abs(yEcran(P, y2) - yEcran(P, y1))
+    Using Pinceau As New SolidBrush(Couleur)
+      MyGr.FillRectangle(Pinceau, xa, ya, w, h)
+    End Using
+    If lBordure Then MyGr.DrawRectangle(Pens.Black, xa, ya, w, h)
+  End Sub
+#End Region
+
   ''' <summary>
   ''' The label starts Decalage pixels right of the square and is centred vertically on it.
   ''' </summary>
@@ -873,8 +958,8 @@ Module Mod_Dessins
       widthMax = Math.Max(widthMax, MyGr.MeasureString(ValI.Value, MyFont).Width)
     Next
     ' Each column is the widest text, plus the square pitch, plus a 30-pixel gap.
-    widthLegendeColor = widthMax + Frm_Main.KAVA * 15 + 30
-    nbClVSLegend = Math.Floor(hZone / (Frm_Main.KAVA * 15))
+    widthLegendeColor = widthMax + KAVA * 15 + 30
+    nbClVSLegend = Math.Floor(hZone / (KAVA * 15))
     nbLegend = Math.Floor(sWI / widthLegendeColor) + 1
     ' Example: hZone 80 and KAVA 1 give 5 rows, and 12 entries give floor(12 / 5) + 1 = 3 columns.
     nbLwLegend = Math.Floor(Legendes.Count / nbClVSLegend) + 1
@@ -883,11 +968,11 @@ Module Mod_Dessins
     iHS = 0
     ' Centres the used columns, leaving out the trailing gap of the last one.
     xLegb = (sWI - (nb1 * (widthLegendeColor) - 30)) / 2
-    yLegb = yTop + ((Frm_Main.KAVA - 1) / 2 * 15) + ((hZone - (nbClVSLegend * Frm_Main.KAVA * 15)) / 2)
+    yLegb = yTop + ((KAVA - 1) / 2 * 15) + ((hZone - (nbClVSLegend * KAVA * 15)) / 2)
     For Each ValI In Legendes
       If iHS < nb1 Then
         xLeg = xLegb + iHS * widthLegendeColor
-        yLeg = yLegb + iVS * Frm_Main.KAVA * 15
+        yLeg = yLegb + iVS * KAVA * 15
         DrawSquareColor(MyGr, ValI.Key, xLeft + xLeg, yLeg, 15, 5, ValI.Value, MyFont)
         iVS = iVS + 1
         If iVS >= nbClVSLegend Then

@@ -6,10 +6,11 @@ Module Mod_Internet
 
     ''' <summary>
     ''' Runs once before any member of the module is first used, so the address and file name are
-    ''' set before either routine builds its download path.
+    ''' set before either routine builds its download path. The address comes from the exe's config
+    ''' file (application setting AdresseInternet).
     ''' </summary>
     Sub New()
-        AdresseInternet = "https://updates.example/maj"
+        AdresseInternet = My.Settings.AdresseInternet
         FichierUpDate = "Update_DRATATIA.txt"
     End Sub
 

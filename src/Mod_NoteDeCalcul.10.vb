@@ -188,6 +188,10 @@ Partial Module Mod_NoteDeCalcul
 
     End Sub
 
+    Private Sub AddCellule(ByVal Largeur As Single, ByVal Bordure As Integer, ByVal Position As PositionTexteInCell)
+        AddCellule(Largeur, Bordure, Position, "")
+    End Sub
+
     Private Sub AddCelluleFond(ByVal Largeur As Single, ByVal Bordure As Integer, ByVal Position As PositionTexteInCell, ByVal Chaine As String)
 
         MyNote.AddLigneInRapport("CELF " & Largeur.ToString & " " & Bordure.ToString & " " & ClePos.Item(Position) & " :" & Chaine)
@@ -200,6 +204,10 @@ Partial Module Mod_NoteDeCalcul
         ' Rows advance the line count by their height but never trigger a page break themselves.
         MyNote.nbLignes += hLigne
 
+    End Sub
+
+    Private Sub InitialiseLigne(ByVal NombreCellules As Integer, ByVal hLigne As Single, ByVal Largeur As Single)
+        InitialiseLigne(NombreCellules, hLigne, Largeur, False, False, False)
     End Sub
 
     Private Sub InitialiseLigne(ByVal NombreCellules As Integer, ByVal hLigne As Single, ByVal Largeur As Single, ByVal lFond As Boolean, ByVal lSup As Boolean, ByVal lInf As Boolean)

@@ -3,11 +3,6 @@ Imports DRATATIA.Mod_Evaluation
 
 Partial Module Mod_NoteDeCalcul
 
-    ''' <summary>
-    ''' Row height shared by every row of the impact factor tables.
-    ''' </summary>
-    Private Const HLIGNETABLE As Single = 1.4F
-
 #Region "Paramètres de calcul"
 
     ''' <summary>

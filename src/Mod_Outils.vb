@@ -588,9 +588,10 @@ Module Mod_Outils
         ThermalResistance
         UValue
         Airflow
+        Entier
     End Enum
 
-    Function GetStringInUnit(ByVal Valeur As Double, ByVal Type As Enu_TypeVariable, ByVal lUnite As Boolean, ByVal lNoteCalcul As Boolean) As String
+    Function GetStringInUnit(ByVal Valeur As Double, ByVal Type As Enu_TypeVariable, ByVal lUnite As Boolean, Optional ByVal lNoteCalcul As Boolean = False) As String
 
 
         Select Case Type
@@ -645,7 +646,7 @@ Module Mod_Outils
     End Function
 
 
-    Function GetStringInUnit(ByVal Valeur As Double, ByVal Type As Enu_TypeVariable, ByVal nbSign As Integer, ByVal nbDigitMax As Integer, ByVal lUnite As Boolean, ByVal lNoteCalcul As Boolean) As String
+    Function GetStringInUnit(ByVal Valeur As Double, ByVal Type As Enu_TypeVariable, ByVal nbSign As Integer, ByVal nbDigitMax As Integer, ByVal lUnite As Boolean, Optional ByVal lNoteCalcul As Boolean = False) As String
 
 
         Dim StrFormat, Res, ResUnit As String
@@ -806,7 +807,7 @@ Module Mod_Outils
                     Enu_TypeVariable.Longueur, Enu_TypeVariable.MasseVolumique, _
                     Enu_TypeVariable.Masse, Enu_TypeVariable.Pourcentage, Enu_TypeVariable.Surface, _
                     Enu_TypeVariable.SansDimension, Enu_TypeVariable.Volume, Enu_TypeVariable.PEC, Enu_TypeVariable.Airflow, _
-                    Enu_TypeVariable.GWP
+                    Enu_TypeVariable.GWP, Enu_TypeVariable.Entier
                 Res = Format(ValDisp, StrFormat)
             Case Enu_TypeVariable.REN_PED_EXCL_RAW, Enu_TypeVariable.REN_PED_RAW, _
                   Enu_TypeVariable.APD_FOSSIL, Enu_TypeVariable.REN_PED, Enu_TypeVariable.REN_SEC_FUELS, _

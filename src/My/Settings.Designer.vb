@@ -61,6 +61,15 @@ Namespace My
                 Return CType(Me("Separateur"),String)
             End Get
         End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("https://updates.example/maj")>  _
+        Public ReadOnly Property AdresseInternet() As String
+            Get
+                Return CType(Me("AdresseInternet"),String)
+            End Get
+        End Property
     End Class
 End Namespace
 
