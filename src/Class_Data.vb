@@ -743,7 +743,8 @@ Public Class Class_Data
         Dim Etapes(4)() As Double
         For e As Integer = 0 To 4 : Etapes(e) = New Double(23) {} : Next
         For j As Integer = 0 To Mat.Length - 1
-            Dim m As Double = Masse(j)
+            'en t/m², les impacts des résultats étant par t de matériau (t CO2 eq)
+            Dim m As Double = Masse(j) / 1000
             Dim r As Double = Recyclage(Mat(j))
             For k As Integer = 0 To 23
                 Etapes(0)(k) += m * ProfilA1A3(Mat(j))(k)

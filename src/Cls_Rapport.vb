@@ -23,8 +23,9 @@ Public Class Cls_Rapport
     Public EtiquetteLigne(4, 1) As String
 
     ''' <summary>
-    ''' Piece of a line in one style. Tab is where the piece starts (units from the start of the line
-    ''' or of the cell), -1 when it follows the previous piece. Titre: 0 text, 1 to 3 title level
+    ''' Piece of a line in one style. Tab is the tab stop where the piece starts (units from the start
+    ''' of the line or of the cell; a stop already passed follows the text), -1 when it follows the
+    ''' previous piece. Titre: 0 text, 1 to 3 title level
     ''' (\W0n), 10 + n cover title (\TIn). Script: 1 superscript (\+), -1 subscript (\-).
     ''' </summary>
     Public Structure Segment
@@ -235,7 +236,8 @@ Public Class Cls_Rapport
         Dim x As Single = x0
 
         For Each S As Segment In Segs
-            If S.Tab >= 0 Then x = x0 + S.Tab * u
+            ' Une tabulation déjà dépassée laisse un demi-caractère après le texte qui précède
+            If S.Tab >= 0 Then x = Math.Max(x + If(x > x0, 0.5F * TaillePolice * u, 0), x0 + S.Tab * u)
             Using F As Font = PoliceSegment(S, u), Pinceau As New SolidBrush(Couleurs(S.Couleur))
                 If lDessin Then MyGr.DrawString(TexteSegment(S), F, Pinceau, x, y + If(S.Script = 1, -0.05F, If(S.Script = -1, 0.45F, 0)) * TaillePolice * u, Fmt)
                 x += MyGr.MeasureString(TexteSegment(S), F, PointF.Empty, Fmt).Width

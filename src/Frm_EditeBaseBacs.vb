@@ -778,13 +778,13 @@ Public Class Frm_EditeBaseBacs
     End Sub
 
     Private Sub MnuAddBac_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnuAddBac.Click
-        ' The new sheet of the shown type takes the first "Sheet n" that is neither a key nor a
+        ' The new sheet of the shown type takes the first "Sheet_n" that is neither a key nor a
         ' label yet, with one thickness of 0.75 mm, then is edited in the grid like the others.
         Dim ii As Integer = 1
-        While MyBacs.ContainsKey("Sheet " & ii) Or MyBacs.Values.Any(Function(b) b.Label = "Sheet " & ii)
+        While MyBacs.ContainsKey("Sheet_" & ii) Or MyBacs.Values.Any(Function(b) b.Label = "Sheet_" & ii)
             ii += 1
         End While
-        MyBacs.Add("Sheet " & ii, New Cls_Bac(AffType, "Sheet " & ii, 0.00075, 0, 0, 0))
+        MyBacs.Add("Sheet_" & ii, New Cls_Bac(AffType, "Sheet_" & ii, 0.00075, 0, 0, 0))
         ReInitCartoBacs()
         ReInitIndex()
         PrepareAffichage(AffType)

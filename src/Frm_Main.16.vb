@@ -151,7 +151,8 @@ Partial Public Class Frm_Main
         InitialiseImpactAffichage(Matres, lPhase, lColMat)
 
         cpImpactTot = 0
-        cpImpact = 0
+        ' Rows 0 and 1 hold the impact name and its unit, as the table header on screen.
+        cpImpact = 2
         For j = 0 To lPhase.Count - 1
             cpImpactTot = cpImpactTot + lColMat(j).Count
         Next
@@ -166,7 +167,7 @@ Partial Public Class Frm_Main
                 cpImpact = cpImpact + 1
             Next
         Next
-        cpImpact = 0
+        cpImpact = 2
 
         mat1(0, 1) = lst_type_ComboBox.SelectedItem.ToString
         mat1(1, 1) = "(" & tabUnit(lst_type_ComboBox.SelectedIndex) & ")"
@@ -568,7 +569,7 @@ Partial Public Class Frm_Main
             Next
 
             'total
-            strLineTitle(0) = strTotalAtoC(cptCat)
+            strLineTitle(0) = strTotalAtoC(listPhasesDisplayed(cptCat) - Enu_Phase.ModuleA)
             Valeur1 = tabStructures(0).GetImpact(lst_type_ComboBox.SelectedIndex + 2, listPhasesDisplayed(cptCat))
             ' tabStructures(1) is read below even for a single solution, so both entries must
             ' exist.

@@ -141,7 +141,7 @@ Partial Public Class Frm_Main
 
         ' The location menu and the use-phase buttons are shown only while the use phase is on.
         If tabStructures(0).UsePhaseON Then
-            cmb_UsePhaseOn.SelectedItem = strNO
+            cmb_UsePhaseOn.SelectedItem = strYES
             etq_LocationMenu.Visible = True
             Pan_LocationLabel1.Visible = True
             Pan_LocationVariables1.Visible = True
@@ -153,7 +153,7 @@ Partial Public Class Frm_Main
 
             GereUsePhaseON(True)
         Else
-            cmb_UsePhaseOn.SelectedItem = strYES
+            cmb_UsePhaseOn.SelectedItem = strNO
             etq_LocationMenu.Visible = False
             Pan_LocationLabel1.Visible = False
             Pan_LocationVariables1.Visible = False

@@ -390,17 +390,17 @@ Partial Public Class Frm_Main
 
 
     ''' <summary>
-    ''' Choosing strNO shows the location menu and the use-phase buttons and sets UsePhaseON on
-    ''' structure 0. Any other choice hides them. Both branches set the concrete floor thickness
+    ''' Choosing strYES shows the location menu and the use-phase buttons and sets UsePhaseON on
+    ''' both structures. Any other choice hides them. Both branches set the concrete floor thickness
     ''' back to 0.
     ''' </summary>
     Private Sub cmb_UsePhaseOn_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmb_UsePhaseOn.SelectedIndexChanged
         If lBuild Then Exit Sub
 
 
-        ' The comparison uses the selected text, so it depends on strNO matching the combo's item
+        ' The comparison uses the selected text, so it depends on strYES matching the combo's item
         ' exactly.
-        If cmb_UsePhaseOn.SelectedItem = strNO Then
+        If cmb_UsePhaseOn.SelectedItem = strYES Then
             'afficher
             etq_LocationMenu.Visible = True
             Pan_LocationLabel1.Visible = True
@@ -412,6 +412,7 @@ Partial Public Class Frm_Main
             Btn_UsePhaseSys.Visible = True
             GereUsePhaseON(True)
             tabStructures(0).UsePhaseON = True
+            tabStructures(1).UsePhaseON = True
             tabStructures(0).UsePhase.Data.ConcreteFloorThickness = 0.0
             tabStructures(1).UsePhase.Data.ConcreteFloorThickness = 0.0
 
@@ -430,7 +431,6 @@ Partial Public Class Frm_Main
             tabStructures(1).UsePhaseON = False
             tabStructures(0).UsePhase.Data.ConcreteFloorSteel = 0
             tabStructures(0).UsePhase.Data.ConcreteFloorThickness = 0.0
-            tabStructures(1).UsePhaseON = True
             tabStructures(1).UsePhase.Data.ConcreteFloorSteel = 0
             tabStructures(1).UsePhase.Data.ConcreteFloorThickness = 0.0
         End If

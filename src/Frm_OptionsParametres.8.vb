@@ -248,6 +248,8 @@ Partial Public Class Frm_OptionsParametres
                 Case txt_ProductionSteelPlatesGWP.Name
                     MyConstLoc.ImpactFactors(Enu_TypeImpact.GWP)(Enu_ValueImpact.ProdSteelPlates) = lVal * lfact
 
+                Case txt_IFProductionElectricPowerGWP.Name
+                    MyConstLoc.ImpactFactors(Enu_TypeImpact.GWP)(Enu_ValueImpact.ElectricPowerUnit) = lVal * lfact
                 Case txt_IFTranportAverageGWP.Name
                     MyConstLoc.ImpactFactors(Enu_TypeImpact.GWP)(Enu_ValueImpact.AverageTransportAcier) = lVal * lfact
                 Case txt_IFDieselProductionGWP.Name
@@ -343,6 +345,8 @@ Partial Public Class Frm_OptionsParametres
                     MyConstLoc.ImpactFactors(Enu_TypeImpact.PEC)(Enu_ValueImpact.ProdSteelRebar) = lVal * lfact
                 Case txt_ProductionSteelPlatesPEC.Name
                     MyConstLoc.ImpactFactors(Enu_TypeImpact.PEC)(Enu_ValueImpact.ProdSteelPlates) = lVal * lfact
+                Case txt_IFProductionElectricPowerPEC.Name
+                    MyConstLoc.ImpactFactors(Enu_TypeImpact.PEC)(Enu_ValueImpact.ElectricPowerUnit) = lVal * lfact
                 Case txt_IFTranportAveragePEC.Name
                     MyConstLoc.ImpactFactors(Enu_TypeImpact.PEC)(Enu_ValueImpact.AverageTransportAcier) = lVal * lfact
                 Case txt_IFDieselProductionPEC.Name

@@ -270,6 +270,7 @@ Partial Public Class Frm_OptionsParametres
         tabStructures(iSol).EolSteelBrStuds = StructureLocale.EolSteelBrStuds
         tabStructures(iSol).EolSteelBrPlates = StructureLocale.EolSteelBrPlates
         tabStructures(iSol).EolSteelBrOSections = StructureLocale.EolSteelBrOSections
+        tabStructures(iSol).ReuseSteelBrOSections = StructureLocale.ReuseSteelBrOSections
         tabStructures(iSol).EolSteelBrORebars = StructureLocale.EolSteelBrORebars
         'Beton
         tabStructures(iSol).EolConcreteBrStructure = StructureLocale.EolConcreteBrStructure
@@ -317,9 +318,9 @@ Partial Public Class Frm_OptionsParametres
         If InfoLogiciel.lExpert Then
             If ValideSaisie() Then
 
-                ' Every solution from 0 to NbSolutions - 1 receives the same values, so no
-                ' solution keeps its own settings for these parameters.
-                For iSol As Integer = 0 To NbSolutions - 1
+                ' Both solutions receive the same values, even with one shown, so solution B does
+                ' not keep older settings once two solutions are shown.
+                For iSol As Integer = 0 To tabStructures.Count - 1
                     '//association des différentes informations saisies
                     '//pour la solution recalculée
                     Transfer(iSol)

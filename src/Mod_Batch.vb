@@ -93,14 +93,28 @@ Module Mod_Batch
                 dicCategorie.Add(Enu_CategorieAffichage.AcierBeams, "Steel Beams")
                 dicCategorie.Add(Enu_CategorieAffichage.AcierColumns, "Steel Columns")
                 dicCategorie.Add(Enu_CategorieAffichage.AcierStudsAndBolts, "Steel StudsAndBolts")
+                dicCategorie.Add(Enu_CategorieAffichage.AcierOthers, "Steel Others")
+                dicCategorie.Add(Enu_CategorieAffichage.WoodBeams, "Wood Beams")
+                dicCategorie.Add(Enu_CategorieAffichage.WoodColumns, "Wood Columns")
+                dicCategorie.Add(Enu_CategorieAffichage.Macrocomponent, "Envelope components")
+                dicCategorie.Add(Enu_CategorieAffichage.UsePhaseHeating, "Use phase Heating")
+                dicCategorie.Add(Enu_CategorieAffichage.UsePhaseCooling, "Use phase Cooling")
+                dicCategorie.Add(Enu_CategorieAffichage.UsePhaseDHW, "Use phase Domestic hot water")
 
         End Select
+        dicCategorie.Add(Enu_CategorieAffichage.Transport, "Transport")
 
-        ' A phase other than these four throws at the dicPhase lookup.
+        ' A phase other than these throws at the dicPhase lookup.
         dicPhase.Add(Enu_Phase.Production, "Production")
         dicPhase.Add(Enu_Phase.Transport, "Transport")
         dicPhase.Add(Enu_Phase.EndOfLife, "End of life")
         dicPhase.Add(Enu_Phase.Bilan, "Life cycle")
+        dicPhase.Add(Enu_Phase.ModuleA, "Module A")
+        dicPhase.Add(Enu_Phase.ModuleB, "Module B")
+        dicPhase.Add(Enu_Phase.ModuleC, "Module C")
+        dicPhase.Add(Enu_Phase.ModuleD, "Module D")
+        dicPhase.Add(Enu_Phase.TotalAtoC, "Total A to C")
+        dicPhase.Add(Enu_Phase.TotalAtoD, "Total A to D")
 
         tabCatIAff(0) = New List(Of Enu_CategorieAffichage)
         tabCatIAff(1) = New List(Of Enu_CategorieAffichage)

@@ -276,7 +276,8 @@ Module Mod_Demarrage
                             End If
                         Case "COMP"
                             If lParam Then
-                                InfoLogiciel.Societe = infos(2)
+                                ' Same as USER: the rest of the line, so a firm name with spaces stays whole.
+                                InfoLogiciel.Societe = FileINI.Lines(i).Substring(FileINI.Lines(i).IndexOf(infos(2), infos(1).Length))
                             Else
                                 InfoLogiciel.Societe = ""
                             End If

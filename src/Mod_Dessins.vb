@@ -405,7 +405,7 @@ Module Mod_Dessins
                 AddRectanglePlein(MyGr, ClrRes(tabListeCATot(ik)(nb)), xBar - tabWResults(IndSol) / 2, val2, xBar + tabWResults(IndSol) / 2, val2 + valeurL, PAff, True)
                 fText = GetStringInUnit(valeurL, UnitTyp, True, False)
                 If lActiveMouse Then Frm_Main.AddComRectangles(xEcran(PAff, xBar - tabWResults(IndSol) / 2), yEcran(PAff, val2), _
-                                                 tabWResults(IndSol) * PAff.CRedY, valeurL * PAff.CRedY, ClrRes(tabListeCATot(ik)(nb)), tabStY(IndSol) & tabLegend(ik), fText, tabListeCATot(ik)(nb))
+                                                 tabWResults(IndSol) * PAff.CRed, valeurL * PAff.CRedY, ClrRes(tabListeCATot(ik)(nb)), tabStY(IndSol) & tabLegend(ik), fText, tabListeCATot(ik)(nb))
                 val2 = val2 + valeurL
               End If
             End If
@@ -961,8 +961,8 @@ Module Mod_Dessins
     widthLegendeColor = widthMax + KAVA * 15 + 30
     nbClVSLegend = Math.Floor(hZone / (KAVA * 15))
     nbLegend = Math.Floor(sWI / widthLegendeColor) + 1
-    ' Example: hZone 80 and KAVA 1 give 5 rows, and 12 entries give floor(12 / 5) + 1 = 3 columns.
-    nbLwLegend = Math.Floor(Legendes.Count / nbClVSLegend) + 1
+    ' Example: hZone 80 and KAVA 1 give 5 rows, and 12 entries give ceiling(12 / 5) = 3 columns.
+    nbLwLegend = Math.Ceiling(Legendes.Count / nbClVSLegend)
     nb1 = Math.Min(nbLwLegend, nbLegend)
     iVS = 0
     iHS = 0

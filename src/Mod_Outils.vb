@@ -128,8 +128,8 @@ Module Mod_Outils
     End Sub
 
     ''' <summary>
-    ''' Returns the folder part including its trailing backslash, or "" when there is none:
-    ''' "C:\a\b.txt" gives "C:\a\". The loop steps i past the backslash, hence i + 1.
+    ''' Returns the folder part including its trailing backslash (or platform separator), or ""
+    ''' when there is none: "C:\a\b.txt" gives "C:\a\". The loop steps i past it, hence i + 1.
     ''' </summary>
     Function Repertoire(ByVal NomFile As String) As String
         Dim i As Integer
@@ -140,7 +140,7 @@ Module Mod_Outils
         TrouveRep = False
         i = n
         While Not TrouveRep And i > 0
-            If Mid(NomFile, i, 1) = "\" Then
+            If Mid(NomFile, i, 1) = "\" Or Mid(NomFile, i, 1) = IO.Path.DirectorySeparatorChar Then
                 TrouveRep = True
             End If
             i -= 1
@@ -182,8 +182,8 @@ Module Mod_Outils
     End Sub
 
     ''' <summary>
-    ''' 0-based index of the last backslash, or -1 when there is none or the string is empty.
-    ''' Forward slashes are not counted.
+    ''' 0-based index of the last backslash or platform separator ("/" under Mono on Linux), or -1
+    ''' when there is none or the string is empty.
     ''' </summary>
     Function LastSlash(ByVal NomChemin As String) As Integer
         Dim i As Integer
@@ -193,7 +193,7 @@ Module Mod_Outils
         TrouveSlash = False
         While Not TrouveSlash And i > 0
             i = i - 1
-            If NomChemin.Substring(i, 1) = "\" Then
+            If NomChemin.Substring(i, 1) = "\" Or NomChemin.Substring(i, 1) = IO.Path.DirectorySeparatorChar Then
                 TrouveSlash = True
             End If
         End While
@@ -259,10 +259,11 @@ Module Mod_Outils
         tabAbbrege.Clear()
         tabLangue.Clear()
 
-        ' Res is compared with the full paths GetFiles returns, which start with RepRec as passed.
-        ' A RepRec ending in "\" would double the backslash in Res and match nothing. Note files
-        ' named "_NDC_XX.LNG" have a different prefix and are not listed.
-        Res = RepRec & "\" & Racine
+        ' Res is compared with the full paths GetFiles returns, which start with RepRec as passed and
+        ' the platform separator ("/" under Mono on Linux). A RepRec ending in a separator would
+        ' double it in Res and match nothing. Note files named "_NDC_XX.LNG" have a different prefix
+        ' and are not listed.
+        Res = RepRec & IO.Path.DirectorySeparatorChar & Racine
         ListFichier = System.IO.Directory.GetFiles(RepRec, "*.LNG")
         For Each Fichier As String In ListFichier
             ind = Fichier.IndexOf(".LNG")
@@ -626,7 +627,8 @@ Module Mod_Outils
            Enu_TypeVariable.SEC_MAT, Enu_TypeVariable.NET_WATER, Enu_TypeVariable.HAZARD_WASTE, Enu_TypeVariable.NON_HAZARD_WASTE, _
            Enu_TypeVariable.RAD_WASTE, Enu_TypeVariable.COMP_REUSE, _
            Enu_TypeVariable.MAT_ENRG, Enu_TypeVariable.EXP_ENERG, Enu_TypeVariable.NON_REN_PED, Enu_TypeVariable.GWP2, _
-           Enu_TypeVariable.ODP, Enu_TypeVariable.AP, Enu_TypeVariable.EP, Enu_TypeVariable.POCP
+           Enu_TypeVariable.ODP, Enu_TypeVariable.AP, Enu_TypeVariable.EP, Enu_TypeVariable.POCP, _
+           Enu_TypeVariable.GWP, Enu_TypeVariable.PEC
 
                 Return GetStringInUnit(Valeur, Type, ScalUnit(indUnit),
                                       DigitUnitMasse(indUnit), lUnite, lNoteCalcul)

@@ -35,7 +35,7 @@ Public Class EditeBaseBacsTests
         Dim Relus As List(Of String) = EditeEtRelit("MnuAddBac_Click", "")
 
         Assert.Equal(Avant + 1, Relus.Count)
-        Assert.Contains("Sheet 1 Composite 1", Relus)
+        Assert.Contains("Sheet_1 Composite 1", Relus)
     End Sub
 
     <Fact>
