@@ -134,7 +134,7 @@ Module Mod_Batch
                 ' two solutions.
                 tamp_string = "     " + dicCategorie(tabCatIAff(p)(C)) + " = "
                 For s = 0 To NbSolutions - 1
-                    tamp_string += " " + GetStringInUnit(tabImp(s)(Enu_TypeImpact.GWP)(tabPhases(p)) _
+                    tamp_string += " " + GetStringInUnit(tabImp(s)(Enu_TypeImpact.GWP2)(tabPhases(p)) _
                                                           (tabCatIAff(p)(C)), Enu_TypeVariable.GWP, False, False)
                 Next
                 Lines.Add(tamp_string)

@@ -18,8 +18,16 @@ Public Module Programme
         Return Methode(NomType, Nom).Invoke(Nothing, Args)
     End Function
 
+    ''' <summary>
+    ''' Starts the program once; every call then gives both solutions a new building, whatever the
+    ''' tests before left.
+    ''' </summary>
     Public Sub Demarre()
-        If lDemarre Then Exit Sub
+        If lDemarre Then
+            tabStructures(0).Initialise(Enu_TypeStructure.Building)
+            tabStructures(1).Initialise(Enu_TypeStructure.Building)
+            Exit Sub
+        End If
         Dim Demarrage As Type = GetType(DRATATIA.ValRet).Assembly.GetType("DRATATIA.Mod_Demarrage")
         Appelle("Mod_Demarrage", "InitialiseVersions")
         Appelle("Mod_Demarrage", "InitialiseBasic")

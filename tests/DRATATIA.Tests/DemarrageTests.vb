@@ -1,0 +1,89 @@
+Imports System.Windows.Forms
+Imports DRATATIA
+Imports DRATATIA.Mod_Declarations
+
+''' <summary>
+''' The start and file jobs of the main window: shown after the start-choice dialog, New, Open and
+''' the recent-file menu. The program's modal dialogs are answered by a timer, as a user would.
+''' </summary>
+Public Class DemarrageTests
+
+    ''' <summary>
+    ''' Runs Action on the first open form of type T once it shows, while the caller's modal dialog
+    ''' waits.
+    ''' </summary>
+    Private Shared Function Repondre(Of T As Form)(ByVal Action As Action(Of T)) As Timer
+        Dim Minuterie As New Timer With {.Interval = 200}
+        AddHandler Minuterie.Tick, Sub()
+                                       For Each F As Form In Application.OpenForms
+                                           If TypeOf F Is T AndAlso F.Visible Then
+                                               Minuterie.Stop()
+                                               Action(DirectCast(F, T))
+                                               Exit For
+                                           End If
+                                       Next
+                                   End Sub
+        Minuterie.Start()
+        Return Minuterie
+    End Function
+
+    Private Shared ReadOnly Property Principale As Frm_Main
+        Get
+            Return DRATATIA.My.MyProject.Forms.Frm_Main
+        End Get
+    End Property
+
+    <Fact>
+    Public Sub LeDemarrageMontreLaFenetrePrincipaleApresLeChoixDeDemarrage()
+        Programme.Demarre()
+        InfoLogiciel.lDemarreChoix = True
+        Repondre(Of Frm_ChoixDemarrage)(Sub(F)
+                                             F.opt_Building.Checked = True
+                                             F.cmd_Valider.PerformClick()
+                                         End Sub)
+        Principale.Show()
+        Application.DoEvents()
+
+        Dim Bloc As New Dictionary(Of String, String)
+        Dim Langue As New Mod_AccesFichiers.cls_LinesOfFile(FileLogiciel.Langue, "#FRMAMECO")
+        Langue.CreationBloc(Bloc)
+        Assert.True(Principale.Visible)
+        Assert.Equal(Bloc("TITLE"), Principale.Text)
+        Assert.Equal(Enu_TypeStructure.Building, tabStructures(0).Type)
+    End Sub
+
+    <Fact>
+    Public Sub NouveauPontPuisNouveauBatiment()
+        Programme.Demarre()
+        Dim GestionNew = Programme.Methode("Frm_Main", "GestionNew")
+        Try
+            Repondre(Of Frm_ChoiceNew)(Sub(F)
+                                           F.opt_Pont.Checked = True
+                                           F.cmd_Valider.PerformClick()
+                                       End Sub)
+            GestionNew.Invoke(Principale, Nothing)
+            Assert.Equal(Enu_TypeStructure.Bridge, tabStructures(0).Type)
+            Assert.Equal(Enu_TypeStructure.Bridge, tabStructures(1).Type)
+        Finally
+            Repondre(Of Frm_ChoiceNew)(Sub(F)
+                                           F.opt_Batiment.Checked = True
+                                           F.cmd_Valider.PerformClick()
+                                       End Sub)
+            GestionNew.Invoke(Principale, Nothing)
+        End Try
+        Assert.Equal(Enu_TypeStructure.Building, tabStructures(0).Type)
+    End Sub
+
+    <Fact>
+    Public Sub UnFichierOuvertPrendLaTeteDesFichiersRecents()
+        Programme.Demarre()
+        Dim Fichier As String = IO.Path.Combine(IO.Path.GetTempPath, "essai_recent.ame")
+        Programme.Methode("Frm_Main", "SauverStructuresActives").Invoke(Principale, {Fichier})
+
+        Programme.Methode("Frm_Main", "GestionOuvertureFile").Invoke(Principale, {Fichier})
+
+        Assert.Contains("essai_recent.ame", Principale.MnuMemoire01.Text)
+        Assert.StartsWith("essai_recent.ame", Principale.Text)
+    End Sub
+
+End Class
