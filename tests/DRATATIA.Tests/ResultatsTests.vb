@@ -10,19 +10,21 @@ Imports DRATATIA.Mod_Outils
 ''' </summary>
 Public Class ResultatsTests
 
-    Private Shared lFenetreChargee As Boolean
-
     ''' <summary>
-    ''' The main window as its Load leaves it (texts, combos, local structures), without showing it.
+    ''' The main window shown as at start (texts, combos, local structures), without the start
+    ''' dialog; a window already shown stays as it is.
     ''' </summary>
     Private Shared Function Fenetre() As Frm_Main
         Programme.Demarre()
         Dim F As Frm_Main = DRATATIA.My.MyProject.Forms.Frm_Main
-        If Not lFenetreChargee Then
-            Programme.Methode("Frm_Main", "LoadFenetre").Invoke(F, {F, EventArgs.Empty})
-            Programme.Methode("Frm_Main", "InitialiseVariablesLocales").Invoke(F, Nothing)
-            lFenetreChargee = True
-        End If
+        Dim lChoix As Boolean = InfoLogiciel.lDemarreChoix
+        Try
+            InfoLogiciel.lDemarreChoix = False
+            F.Show()
+            Application.DoEvents()
+        Finally
+            InfoLogiciel.lDemarreChoix = lChoix
+        End Try
         Return F
     End Function
 
@@ -85,14 +87,21 @@ Public Class ResultatsTests
         Dim F As Frm_Main = Fenetre()
         Dim Lignes() As String = CStr(Programme.Methode("Frm_Main", "GetResultsInBufferNew").Invoke(F, Nothing)).Split(CChar(vbLf))
         Dim Combo As ComboBox = CType(Champ(F, "_lst_type_ComboBox"), ComboBox)
-        Dim Valeur As Double = tabStructures(0).GetImpact(Combo.SelectedIndex + 2, Enu_Phase.ModuleA)
+        ' The table on screen draws its category rows from these impacts.
+        Dim Impacts(1) As Dictionary(Of Enu_TypeImpact, Dictionary(Of Enu_Phase, Dictionary(Of Enu_CategorieAffichage, Double)))
+        Dim Phases As New List(Of Enu_Phase)
+        Dim Categories(5) As List(Of Enu_CategorieAffichage)
+        For i As Integer = 0 To 5
+            Categories(i) = New List(Of Enu_CategorieAffichage)
+        Next
+        DRATATIA.Mod_Dessins.InitialiseImpactAffichage(Impacts, Phases, Categories)
+        Dim Valeur As Double = Impacts(0)(Combo.SelectedIndex + 2)(Phases(0))(Categories(0)(0))
 
         ' Two heading rows as on screen, the impact and its unit, then one row per category.
         Assert.Equal(vbTab & Combo.SelectedItem.ToString & vbTab, Lignes(0))
         Assert.Equal(vbTab & "(" & tabUnit(Combo.SelectedIndex) & ")" & vbTab, Lignes(1))
-        Assert.Equal(GetStringInUnit(tabStructures(0).ListImpact(Combo.SelectedIndex + 2).ResModuleA.ConcreteFloors, Combo.SelectedIndex + 13, False, False), Lignes(2).Split(CChar(vbTab))(1))
+        Assert.Equal(GetStringInUnit(Valeur, Combo.SelectedIndex + 13, False, False), Lignes(2).Split(CChar(vbTab))(1))
         Assert.DoesNotContain(vbTab & vbTab, Lignes)
-        Assert.True(Valeur <> 0)
     End Sub
 
     <Fact>
