@@ -14,7 +14,8 @@ Public Class OptionsTests
         Dim User As String = InfoLogiciel.User, Societe As String = InfoLogiciel.Societe
         Dim Choix As Boolean = InfoLogiciel.lDemarreChoix
         Dim TypeDefaut As Enu_TypeStructure = DefaultTypeStructure
-        Dim Const0 As Cls_Constantes = Constantes
+        Dim Const0 As Cls_Constantes = Constantes, Bacs0 As Dictionary(Of String, Cls_Bac) = BacsAcier
+        Dim Structures As New List(Of Cls_Structure)(tabStructures)
         Try
             InfoLogiciel.User = "Jean Dupont"
             InfoLogiciel.Societe = "Acier et Fils"
@@ -26,6 +27,8 @@ Public Class OptionsTests
             InfoLogiciel.lDemarreChoix = True
             DefaultTypeStructure = Enu_TypeStructure.Building
 
+            ' As at a real start, the start fills an empty list with its two structures.
+            tabStructures.Clear()
             Programme.Appelle("Mod_Demarrage", "Initialise_DRATATIA")
 
             Assert.Equal("Jean Dupont", InfoLogiciel.User)
@@ -34,9 +37,11 @@ Public Class OptionsTests
             Assert.Equal(Enu_TypeStructure.Bridge, DefaultTypeStructure)
             Assert.Equal("EN", InfoLogiciel.Langue)
         Finally
-            ' The second start added two structures and new constants: the first ones stay.
-            tabStructures.RemoveRange(2, tabStructures.Count - 2)
+            ' The second start made its own structures, constants and sheets: the first ones come back.
+            tabStructures.Clear()
+            tabStructures.AddRange(Structures)
             Constantes = Const0
+            BacsAcier = Bacs0
             InfoLogiciel.User = User
             InfoLogiciel.Societe = Societe
             InfoLogiciel.lDemarreChoix = Choix
