@@ -690,7 +690,8 @@ Suite:
     'Quitter le programme principal
     '*********************************
     Private Sub MnuFileExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnuFileExit.Click
-        End
+        ' Closing goes through FormClosing: the save prompt, then the clean-up of QuitterDratatia.
+        Me.Close()
     End Sub
 
 #End Region

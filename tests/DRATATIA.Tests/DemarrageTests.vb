@@ -86,4 +86,28 @@ Public Class DemarrageTests
         Assert.StartsWith("essai_recent.ame", Principale.Text)
     End Sub
 
+    <Fact>
+    Public Sub QuitterParLeMenuEffaceLesCopiesDesLangues()
+        Programme.Demarre()
+        Dim Choix As Boolean = InfoLogiciel.lDemarreChoix
+        Dim Fenetre As New Frm_Main
+        Try
+            InfoLogiciel.lDemarreChoix = False
+            Fenetre.Show()
+            Application.DoEvents()
+            tabStructures(0).DonneesSauvees = True
+            Fenetre.MnuFileExit.PerformClick()
+            Application.DoEvents()
+
+            Assert.False(Fenetre.Visible)
+            Assert.Empty(IO.Directory.GetFiles(RepLogiciel.Config, "*.LNG"))
+        Finally
+            InfoLogiciel.lDemarreChoix = Choix
+            ' The start copies them again from the install folder.
+            For Each Fichier As String In IO.Directory.GetFiles(AppDomain.CurrentDomain.BaseDirectory, "*.LNG")
+                IO.File.Copy(Fichier, IO.Path.Combine(RepLogiciel.Config, IO.Path.GetFileName(Fichier)), True)
+            Next
+        End Try
+    End Sub
+
 End Class
