@@ -61,7 +61,6 @@ Public Class Cls_RememberOpenFile
                         ' the end of the stream or on bad data. The last record read wins,
                         ' including its nMaxFiles.
                         MaListe = DirectCast(objFmt.Deserialize(objFS), ListeFichiersOuverts)
-                        objFS.Flush()
                     Catch
                         Exit Do
 

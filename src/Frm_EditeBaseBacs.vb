@@ -198,8 +198,12 @@ Public Class Frm_EditeBaseBacs
         CartoBacs.Add(Enu_TypeFloor.DryFloor, New List(Of String))
         Dim MyBac As KeyValuePair(Of String, Cls_Bac)
         ' Every sheet's Type must be one of the four keys added above, or the lookup throws.
+        ' The working copy holds copies of the sheets, so Cancel leaves BacsAcier as it was.
         For Each MyBac In BacsAcier
-            MyBacs.Add(MyBac.Key, MyBac.Value)
+            Dim Copie As New Cls_Bac(MyBac.Value.Type, MyBac.Value.Label, 0, 0, MyBac.Value.dSlabMin, MyBac.Value.vConSlabMin)
+            Copie.Epaisseur = New List(Of Double)(MyBac.Value.Epaisseur)
+            Copie.mSurf = New List(Of Double)(MyBac.Value.mSurf)
+            MyBacs.Add(MyBac.Key, Copie)
             CartoBacs(MyBac.Value.Type).Add(MyBac.Key)
         Next
     End Sub
@@ -906,8 +910,9 @@ Public Class Frm_EditeBaseBacs
     Private Sub TransfertSaisie()
         BacsAcier.Clear()
         Dim MyBac As KeyValuePair(Of String, Cls_Bac)
+        ' Keyed by label, as the floor lists show labels, so a renamed sheet is found.
         For Each MyBac In MyBacs
-            BacsAcier.Add(MyBac.Key, MyBac.Value)
+            BacsAcier.Add(MyBac.Value.Label, MyBac.Value)
         Next
 
     End Sub

@@ -726,6 +726,13 @@ Suite:
 
         Frm_EditeBaseBacs.ShowDialog()
         Frm_EditeBaseBacs.Dispose()
+        ' The sheet lists are refilled from the catalogue the editor may have changed, each
+        ' keeping its solution's sheet.
+        Dim lTempo As Boolean = lBuild
+        lBuild = True
+        RemplirComboBacs(MyStructures(0).Floor.Type, Me.Cmb_SteelDeckA, True, 0)
+        RemplirComboBacs(MyStructures(1).Floor.Type, Me.Cmb_SteelDeckB, True, 1)
+        lBuild = lTempo
     End Sub
 
 #End Region
@@ -768,6 +775,9 @@ Suite:
                     tabStructures(1).IDLabel = tabStructures(0).IDLabel & "_B"
                     tabStructures(0).Initialise(Type)
                     tabStructures(1).Initialise(Type)
+                    ' A new structure has no file yet, so Save goes through Save As.
+                    tabStructures(0).FileName = "" : tabStructures(1).FileName = ""
+                    MAJ_TitreFenetre("")
 
                     ' The working copies are refreshed from the newly initialised solutions. This
                     ' keeps later change checks from comparing against the old structure.

@@ -28,18 +28,16 @@ Partial Public Class Frm_Main
                 DrawMultiGrapheNewResults(MyGr2, img_Post.ClientRectangle.Width, img_Post.ClientRectangle.Height, _
                                           0.0F, 0.0F, AffType, -1, NbSolutions, txt_BuildingAreaDefA.Font.Name, _
                                           OptionsBarChart, lDisplay, True)
-                ' The image is placed on the clipboard before the bitmap and its Graphics are
-                ' disposed.
+                ' The image is placed on the clipboard before its Graphics is disposed. The bitmap
+                ' stays alive, since the clipboard may keep it rather than a copy.
                 My.Computer.Clipboard.SetImage(respour)
                 MyGr2.Dispose()
-                respour.Dispose()
             Case Enu_ShowResult.Tableau
                 MyGr2 = Graphics.FromImage(respour)
                 MyGr2.Clear(Color.White)
                 DrawTableResults(MyGr2, rectdim.Width, rectdim.Height, NbSolutions)
                 My.Computer.Clipboard.SetImage(respour)
                 MyGr2.Dispose()
-                respour.Dispose()
             Case Enu_ShowResult.GraphiqueRadial
                 Dim ResIn As Bitmap
                 Dim ResIn2 As Bitmap

@@ -29,6 +29,12 @@ Partial Public Class Frm_Main
 #Region "Gestion des rectangles d'info-bulle"
     Public Sub InitialiseComRectangles()
         ComRect.Clear()
+        ' A tooltip left from a chart the mouse has left goes with its rectangles, so its Paint never
+        ' reads the emptied list. Under the mouse it stays: each Paint of img_Post clears them.
+        If Not img_Post.ClientRectangle.Contains(img_Post.PointToClient(Control.MousePosition)) Then
+            img_Comment.Visible = False
+            img_Shadow.Visible = False
+        End If
     End Sub
 
     Public Sub AddComRectangles(ByVal xLeft As Single, ByVal yTop As Single, ByVal Width As Single, ByVal Height As Single, ByVal ClrCom As Color, ByVal Phase As String, ByVal strValue As String, ByVal TypeVar As Enu_CategorieAffichage)

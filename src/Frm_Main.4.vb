@@ -114,11 +114,18 @@ Partial Public Class Frm_Main
 							Case "B"
 								tabStructures(0).Type = Enu_TypeStructure.Building
 						End Select
+						' A changed type is named as File > New names it; B still holds the old type here.
+						If tabStructures(1).Type <> tabStructures(0).Type Then
+							tabStructures(0).IDLabel = GetTitleForNewStructure(tabStructures(0).Type)
+							tabStructures(1).IDLabel = tabStructures(0).IDLabel & "_B"
+						End If
 						' Both structures take the same type so they are always compared as the
 						' same kind.
 						tabStructures(1).Type = tabStructures(0).Type
 						tabStructures(0).Initialise(tabStructures(0).Type)
 						tabStructures(1).Initialise(tabStructures(1).Type)
+						' The project panel, shown before this dialog, shows the new names.
+						AffichePanelEnCours()
 				End Select
 			End If
 			' A form shown with ShowDialog is not disposed on close, so it is released here after

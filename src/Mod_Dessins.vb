@@ -65,6 +65,13 @@ Module Mod_Dessins
         ' ListImpact must hold an entry for every impact type except GWP and PEC.
         lstLabel.Add(tabStructures(NumSol).ListImpact(TypeImpact).parametre.LabelAbbreviation)
         lstLabelCmp.Add(tabStructures(NumSol).ListImpact(TypeImpact).parametre.LabelComplet)
+        ' Each module of this impact is computed first, as the table does, so the two totals
+        ' follow the current data whatever view was shown before.
+        tabStructures(NumSol).GetImpact(TypeImpact, Enu_Phase.ModuleA)
+        tabStructures(0).GetImpact(TypeImpact, Enu_Phase.ModuleB)
+        tabStructures(NumSol).ListImpact(TypeImpact).ResModuleB = tabStructures(0).ListImpact(TypeImpact).ResModuleB
+        tabStructures(NumSol).GetImpact(TypeImpact, Enu_Phase.ModuleC)
+        tabStructures(NumSol).GetImpact(TypeImpact, Enu_Phase.ModuleD)
         DoubleA1 = Math.Abs(tabStructures(NumSol).GetImpact(TypeImpact, Enu_Phase.TotalAtoC))
         DoubleA2 = Math.Abs(tabStructures(NumSol).GetImpact(TypeImpact, Enu_Phase.TotalAtoD))
         ' If either total is zero, both points are set to 1 and the axis shows no difference.

@@ -9,14 +9,14 @@ Imports DRATATIA.Mod_Declarations
 Public Class DemarrageTests
 
     ''' <summary>
-    ''' Runs Action on the first open form of type T once it shows, while the caller's modal dialog
-    ''' waits.
+    ''' Runs Action on the first open form of type T (and of the type name Nom, when given) once it
+    ''' shows, while the caller's modal dialog waits.
     ''' </summary>
-    Private Shared Function Repondre(Of T As Form)(ByVal Action As Action(Of T)) As Timer
+    Friend Shared Function Repondre(Of T As Form)(ByVal Action As Action(Of T), Optional ByVal Nom As String = Nothing) As Timer
         Dim Minuterie As New Timer With {.Interval = 200}
         AddHandler Minuterie.Tick, Sub()
                                        For Each F As Form In Application.OpenForms
-                                           If TypeOf F Is T AndAlso F.Visible Then
+                                           If TypeOf F Is T AndAlso F.Visible AndAlso (Nom Is Nothing OrElse F.GetType.Name = Nom) Then
                                                Minuterie.Stop()
                                                Action(DirectCast(F, T))
                                                Exit For
@@ -57,6 +57,7 @@ Public Class DemarrageTests
         Programme.Demarre()
         Dim GestionNew = Programme.Methode("Frm_Main", "GestionNew")
         Try
+            tabStructures(0).FileName = IO.Path.Combine(IO.Path.GetTempPath, "essai_ancien.ame")
             Repondre(Of Frm_ChoiceNew)(Sub(F)
                                            F.opt_Pont.Checked = True
                                            F.cmd_Valider.PerformClick()
@@ -64,6 +65,8 @@ Public Class DemarrageTests
             GestionNew.Invoke(Principale, Nothing)
             Assert.Equal(Enu_TypeStructure.Bridge, tabStructures(0).Type)
             Assert.Equal(Enu_TypeStructure.Bridge, tabStructures(1).Type)
+            ' A new structure has no file yet, so Save goes through Save As.
+            Assert.Equal("", tabStructures(0).FileName)
         Finally
             Repondre(Of Frm_ChoiceNew)(Sub(F)
                                            F.opt_Batiment.Checked = True

@@ -1,4 +1,6 @@
 Imports System.Reflection
+Imports System.Windows.Forms
+Imports DRATATIA
 Imports DRATATIA.Mod_Declarations
 Imports DRATATIA.Mod_Outils
 
@@ -46,6 +48,54 @@ Public Class EditeBaseBacsTests
 
         Assert.Equal(BacsAcier.Count - 1, Relus.Count)
         Assert.DoesNotContain(Relus, Function(l) l.StartsWith(Cle & " "))
+    End Sub
+
+    ''' <summary>
+    ''' In the open editor, clicks the input zone of type Zone of the sheet Cle, as a user does, and
+    ''' types Texte.
+    ''' </summary>
+    Private Shared Sub Saisit(ByVal Frm As Frm_EditeBaseBacs, ByVal Cle As String, ByVal Zone As Enu_TypeZoneSaisie, ByVal Texte As String)
+        Dim Cellules = CType(Frm.GetType.GetField("MyCells", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Frm), List(Of Cls_Cellule))
+        Dim Zones = Function(c As Cls_Cellule) Enumerable.Range(0, CType(GetType(Cls_Cellule).GetField("Zones", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(c), IList).Count).Where(Function(z) c.ZoneType(z) = Zone)
+        Dim Cellule As Cls_Cellule = Cellules.First(Function(c) c.IndexBac = Cle AndAlso Zones(c).Any)
+        Dim iZone As Integer = Zones(Cellule).First
+        Programme.Methode("Frm_EditeBaseBacs", "Pan_Work_MouseDown").Invoke(Frm, {Frm.Pan_Work, New MouseEventArgs(MouseButtons.Left, 1, CInt(Cellule.ZoneLeft(iZone)) + 2, CInt(Cellule.ZoneTop(iZone)) + 2, 0)})
+        Frm.txt_Saisie.Text = Texte
+    End Sub
+
+    <Fact>
+    Public Sub AnnulerGardeLesTolesEtOKRenommeLaToleDansLaListeDesPlanchers()
+        Dim Principale As Frm_Main = ResultatsTests.Fenetre()
+        Dim Locale As Cls_Structure = CType(GetType(Frm_Main).GetField("MyStructures", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Principale), Cls_Structure())(0)
+        Dim Avant As String = Locale.Bac.Label
+        Dim Editer = Programme.Methode("Frm_Main", "MnuEditDataBase_Click")
+        Try
+            Dim Masse As Double = BacsAcier("Trapezoidal_80").mSurf(0)
+            DemarrageTests.Repondre(Of Frm_EditeBaseBacs)(Sub(F)
+                                                              Saisit(F, "Trapezoidal_80", Enu_TypeZoneSaisie.MasseSurfacique, "20")
+                                                              F.cmd_Annuler.PerformClick()
+                                                          End Sub)
+            Editer.Invoke(Principale, {Principale, EventArgs.Empty})
+            Assert.Equal(Masse, BacsAcier("Trapezoidal_80").mSurf(0))
+
+            ' OK, then No: the catalogue changes in memory, the file does not.
+            DemarrageTests.Repondre(Of Frm_EditeBaseBacs)(Sub(F)
+                                                              Saisit(F, "Re-entrant_51", Enu_TypeZoneSaisie.Label, "Deck_70")
+                                                              DemarrageTests.Repondre(Of Form)(Sub(M) M.DialogResult = DialogResult.No, "MessageBoxForm")
+                                                              F.cmd_Valider.PerformClick()
+                                                          End Sub)
+            Editer.Invoke(Principale, {Principale, EventArgs.Empty})
+            Dim Liste As List(Of String) = Principale.Cmb_SteelDeckA.Items.Cast(Of String).ToList
+            Assert.Equal(BacsAcier.Values.Where(Function(b) b.Type = Locale.Floor.Type).Select(Function(b) b.Label), Liste)
+            Assert.Contains("Deck_70", Liste)
+            Assert.DoesNotContain("Re-entrant_51", Liste)
+            Principale.Cmb_SteelDeckA.Text = "Deck_70"
+            Assert.Equal("Deck_70", Locale.Bac.Label)
+            Assert.Equal(BacsAcier("Deck_70").mSurf(0), Locale.Bac.mSurf(0))
+        Finally
+            ChargerBaseBacs(FileLogiciel.Bacs, BacsAcier, True)
+            Locale.Bac.TransfertFrom(BacsAcier(Avant))
+        End Try
     End Sub
 
 End Class

@@ -40,4 +40,19 @@ Public Class FichiersTests
         Assert.Equal(2, Bloc.Count)
     End Sub
 
+    <Fact>
+    Public Sub LesFichiersRecentsRelusSontLaDerniereListeEnregistree()
+        Dim Fichier As String = IO.Path.Combine(IO.Path.GetTempPath, "essai_recents.bin")
+        IO.File.Delete(Fichier)
+        Dim Recents As New Cls_RememberOpenFile(4)
+        For Each Nom As String In {"a.ame", "b.ame", "c.ame"}
+            Recents.AddFile(Nom)
+            Recents.StockeInBinFile(Fichier)
+        Next
+
+        Dim Relus As New Cls_RememberOpenFile(4)
+        Relus.Initialise(Fichier)
+        Assert.Equal({"c.ame", "b.ame", "a.ame"}, Relus.MaListe.NomFichier)
+    End Sub
+
 End Class

@@ -26,4 +26,31 @@ Public Class GraphiqueRadialTests
         Assert.Contains(Drawing.Color.Blue.ToArgb, Couleurs)
     End Sub
 
+    <Fact>
+    Public Sub LeGrapheRadialDUnNouveauPontSuitLesTotauxDuTableau()
+        Programme.Demarre()
+        tabStructures(0).Initialise(Enu_TypeStructure.Bridge)
+        tabStructures(1).Initialise(Enu_TypeStructure.Bridge)
+        tabStructures(0).mBrSteelProfiles = 5 * tabStructures(0).mBrSteelProfiles
+        Dim Graphique As New Class_GraphiqueRadial(New Drawing.Size(400, 400), New Drawing.Point(0, 0))
+        DRATATIA.Mod_Dessins.GenereGrapheRadial(0, Graphique)
+
+        ' The table's path computes every module, then the totals.
+        Dim Empreinte(1) As Dictionary(Of Enu_TypeImpact, Dictionary(Of Enu_Phase, Dictionary(Of Enu_CategorieAffichage, Double)))
+        Dim IndCatAff() As List(Of Enu_CategorieAffichage) = Enumerable.Range(0, 6).Select(Function(i) New List(Of Enu_CategorieAffichage)).ToArray
+        DRATATIA.Mod_Dessins.InitialiseImpactAffichage(Empreinte, New List(Of Enu_Phase), IndCatAff)
+        Dim Point As Integer = 0
+        For Each Type As Enu_TypeImpact In [Enum].GetValues(GetType(Enu_TypeImpact))
+            If Type = Enu_TypeImpact.GWP Or Type = Enu_TypeImpact.PEC Then Continue For
+            Dim AtoC As Double = Math.Abs(tabStructures(0).ListImpact(Type).ResBrTotalAtoC.Total)
+            Dim AtoD As Double = Math.Abs(tabStructures(0).ListImpact(Type).ResBrTotalAtoD.Total)
+            ' An axis with a zero total shows no difference, whatever the data.
+            If AtoC * AtoD <> 0 Then
+                Assert.Equal(AtoC / Math.Max(AtoC, AtoD), Graphique.Graph.Series("Serie A to C").Points(Point).YValues(0), 9)
+                Assert.Equal(AtoD / Math.Max(AtoC, AtoD), Graphique.Graph.Series("Serie A to D").Points(Point).YValues(0), 9)
+            End If
+            Point += 1
+        Next
+    End Sub
+
 End Class

@@ -14,7 +14,7 @@ Public Class ResultatsTests
     ''' The main window shown as at start (texts, combos, local structures), without the start
     ''' dialog; a window already shown stays as it is.
     ''' </summary>
-    Private Shared Function Fenetre() As Frm_Main
+    Friend Shared Function Fenetre() As Frm_Main
         Programme.Demarre()
         Dim F As Frm_Main = DRATATIA.My.MyProject.Forms.Frm_Main
         Dim lChoix As Boolean = InfoLogiciel.lDemarreChoix
