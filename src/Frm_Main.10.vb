@@ -728,11 +728,11 @@ Suite:
         Frm_EditeBaseBacs.Dispose()
         ' The sheet lists are refilled from the catalogue the editor may have changed, each
         ' keeping its solution's sheet.
-        Dim lTempo As Boolean = lBuild
+        Dim lTempoRemplirCombo As Boolean = lBuild
         lBuild = True
         RemplirComboBacs(MyStructures(0).Floor.Type, Me.Cmb_SteelDeckA, True, 0)
         RemplirComboBacs(MyStructures(1).Floor.Type, Me.Cmb_SteelDeckB, True, 1)
-        lBuild = lTempo
+        lBuild = lTempoRemplirCombo
     End Sub
 
 #End Region

@@ -66,7 +66,7 @@ Public Class EditeBaseBacsTests
     <Fact>
     Public Sub AnnulerGardeLesTolesEtOKRenommeLaToleDansLaListeDesPlanchers()
         Dim Principale As Frm_Main = ResultatsTests.Fenetre()
-        Dim Locale As Cls_Structure = CType(GetType(Frm_Main).GetField("MyStructures", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Principale), Cls_Structure())(0)
+        Dim Locale As Cls_Structure = CType(ResultatsTests.Champ(Principale, "MyStructures"), Cls_Structure())(0)
         Dim Avant As String = Locale.Bac.Label
         Dim Editer = Programme.Methode("Frm_Main", "MnuEditDataBase_Click")
         Try

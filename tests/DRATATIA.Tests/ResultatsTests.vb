@@ -28,7 +28,7 @@ Public Class ResultatsTests
         Return F
     End Function
 
-    Private Shared Function Champ(ByVal F As Frm_Main, ByVal Nom As String) As Object
+    Friend Shared Function Champ(ByVal F As Frm_Main, ByVal Nom As String) As Object
         Return GetType(Frm_Main).GetField(Nom, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(F)
     End Function
 
