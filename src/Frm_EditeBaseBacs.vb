@@ -873,6 +873,11 @@ Public Class Frm_EditeBaseBacs
     End Sub
 
     Private Function IsLabelValide(ByVal Label As String) As Boolean
+        ' A label keys the catalogue: it may be neither empty nor another sheet's.
+        If Label = "" Then Return False
+        For Each MyBac As KeyValuePair(Of String, Cls_Bac) In MyBacs
+            If MyBac.Key <> IndexBac AndAlso MyBac.Value.Label = Label Then Return False
+        Next
         Return True
     End Function
 

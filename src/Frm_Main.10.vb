@@ -727,11 +727,13 @@ Suite:
         Frm_EditeBaseBacs.ShowDialog()
         Frm_EditeBaseBacs.Dispose()
         ' The sheet lists are refilled from the catalogue the editor may have changed, each
-        ' keeping its solution's sheet.
+        ' showing the sheet picked in its working copy.
         Dim lTempoRemplirCombo As Boolean = lBuild
         lBuild = True
         RemplirComboBacs(MyStructures(0).Floor.Type, Me.Cmb_SteelDeckA, True, 0)
         RemplirComboBacs(MyStructures(1).Floor.Type, Me.Cmb_SteelDeckB, True, 1)
+        Me.Cmb_SteelDeckA.Text = MyStructures(0).Bac.Label
+        Me.Cmb_SteelDeckB.Text = MyStructures(1).Bac.Label
         lBuild = lTempoRemplirCombo
     End Sub
 

@@ -67,6 +67,10 @@ Public Class DemarrageTests
             Assert.Equal(Enu_TypeStructure.Bridge, tabStructures(1).Type)
             ' A new structure has no file yet, so Save goes through Save As.
             Assert.Equal("", tabStructures(0).FileName)
+            ' Reading a bridge file sets the geometry to 0.
+            Dim Fichier As String = IO.Path.Combine(IO.Path.GetTempPath, "essai_pont.ame")
+            Programme.Methode("Frm_Main", "SauverStructuresActives").Invoke(Principale, {Fichier})
+            Programme.Methode("Frm_Main", "GestionOuvertureFile").Invoke(Principale, {Fichier})
         Finally
             Repondre(Of Frm_ChoiceNew)(Sub(F)
                                            F.opt_Batiment.Checked = True
@@ -75,6 +79,10 @@ Public Class DemarrageTests
             GestionNew.Invoke(Principale, Nothing)
         End Try
         Assert.Equal(Enu_TypeStructure.Building, tabStructures(0).Type)
+        ' A new building has the default geometry and finite results.
+        Assert.Equal({20.0, 10.0, 1.0}, {tabStructures(0).Longueur, tabStructures(0).Largeur, tabStructures(0).NbFloor})
+        Dim Total As Double = tabStructures(0).GetImpact(Enu_TypeImpact.GWP2, Enu_Phase.TotalAtoD)
+        Assert.False(Double.IsNaN(Total) OrElse Double.IsInfinity(Total))
     End Sub
 
     <Fact>

@@ -70,6 +70,8 @@ Public Class EditeBaseBacsTests
         Dim Avant As String = Locale.Bac.Label
         Dim Editer = Programme.Methode("Frm_Main", "MnuEditDataBase_Click")
         Try
+            ' A sheet picked on the Floors panel, not yet stored, is shown again after the editor.
+            Principale.Cmb_SteelDeckA.Text = "Trapezoidal_80"
             Dim Masse As Double = BacsAcier("Trapezoidal_80").mSurf(0)
             DemarrageTests.Repondre(Of Frm_EditeBaseBacs)(Sub(F)
                                                               Saisit(F, "Trapezoidal_80", Enu_TypeZoneSaisie.MasseSurfacique, "20")
@@ -77,6 +79,7 @@ Public Class EditeBaseBacsTests
                                                           End Sub)
             Editer.Invoke(Principale, {Principale, EventArgs.Empty})
             Assert.Equal(Masse, BacsAcier("Trapezoidal_80").mSurf(0))
+            Assert.Equal("Trapezoidal_80", Principale.Cmb_SteelDeckA.Text)
 
             ' OK, then No: the catalogue changes in memory, the file does not.
             DemarrageTests.Repondre(Of Frm_EditeBaseBacs)(Sub(F)
@@ -95,6 +98,28 @@ Public Class EditeBaseBacsTests
         Finally
             ChargerBaseBacs(FileLogiciel.Bacs, BacsAcier, True)
             Locale.Bac.TransfertFrom(BacsAcier(Avant))
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub UnLibelleDejaPrisOuVideEstRefuse()
+        Dim Principale As Frm_Main = ResultatsTests.Fenetre()
+        Try
+            Dim Masse As Double = BacsAcier("Re-entrant_51").mSurf(0)
+            ' Typed one key at a time: "Trapezoidal_8" is taken, "Trapezoidal_80" and "" are not.
+            DemarrageTests.Repondre(Of Frm_EditeBaseBacs)(Sub(F)
+                                                              Saisit(F, "Re-entrant_51", Enu_TypeZoneSaisie.Label, "Trapezoidal_8")
+                                                              F.txt_Saisie.Text = "Trapezoidal_80"
+                                                              F.txt_Saisie.Text = ""
+                                                              DemarrageTests.Repondre(Of Form)(Sub(M) M.DialogResult = DialogResult.No, "MessageBoxForm")
+                                                              F.cmd_Valider.PerformClick()
+                                                          End Sub)
+            Programme.Methode("Frm_Main", "MnuEditDataBase_Click").Invoke(Principale, {Principale, EventArgs.Empty})
+            Assert.Equal(Masse, BacsAcier("Trapezoidal_8").mSurf(0))
+            Assert.NotEqual(Masse, BacsAcier("Trapezoidal_80").mSurf(0))
+            Assert.All(BacsAcier, Sub(b) Assert.Equal(b.Key, b.Value.Label))
+        Finally
+            ChargerBaseBacs(FileLogiciel.Bacs, BacsAcier, True)
         End Try
     End Sub
 
