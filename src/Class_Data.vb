@@ -489,17 +489,7 @@ Public Class Class_Data
         hfunction_end_place_date = NouveauScenario()
         Gainfunction_place_date = NouveauScenario()
 
-        'Géométrie par défaut
-        lb = 20 : wb = 10 : nbfl = 1 : hfloor = 3 : hfloorceiling = 2.7
-        lAreaDefaut = True
-        Aroof = lb * wb
-        Aconditionedarea = (nbfl + 1) * lb * wb
-        For i As Integer = 1 To 4
-            Alat(i) = (nbfl + 1) * If(i Mod 2 = 1, lb, wb) * hfloor
-            AlatPercentage_opening(i) = 20
-            Fglazing_sh(i) = 1
-            Fwall_sh(i) = 1
-        Next
+        InitGeometry()
         Fglazing_sh_roof = 1
         Uext_floor = 0.3 : Uslopedroof = 0.25 : Ufloorunconditionedspace = 0.3 : Uf = 0.5
 
@@ -531,6 +521,20 @@ Public Class Class_Data
         InitIndoorConditions(Building)
         InitHeatingCoolingSystem(Building)
         InitDHWSystemType(Building)
+    End Sub
+
+    'Géométrie par défaut
+    Public Sub InitGeometry()
+        lb = 20 : wb = 10 : nbfl = 1 : hfloor = 3 : hfloorceiling = 2.7
+        lAreaDefaut = True
+        Aroof = lb * wb
+        Aconditionedarea = (nbfl + 1) * lb * wb
+        For i As Integer = 1 To 4
+            Alat(i) = (nbfl + 1) * If(i Mod 2 = 1, lb, wb) * hfloor
+            AlatPercentage_opening(i) = 20
+            Fglazing_sh(i) = 1
+            Fwall_sh(i) = 1
+        Next
     End Sub
 
     Private Shared Function NouveauScenario() As Double()()()()

@@ -268,8 +268,8 @@ Partial Public Class Cls_Structure
                 mBrSteelStuds = 2.0                                 'nbre/m2 d'aire de deck
                 mConcreteArmatures = 50.0                           'kg/m3 de béton
             Case Enu_TypeStructure.Building
-                ' A new building starts from a fresh Class_Data's geometry, which a bridge file sets to 0.
-                Longueur = 20.0 : Largeur = 10.0 : NbFloor = 1
+                ' A new building starts from a fresh Class_Data's geometry, whatever the former structure left.
+                UsePhase.Data.InitGeometry()
                 ' Goes through the AreaFloor property, so UsePhase must already exist.
                 AreaFloor = AirePlanchersDefaut
                 BetonPlancher.RhoCement = 350.0                 'ciment/m3 de béton

@@ -54,9 +54,15 @@ Public Class DemarrageTests
 
     <Fact>
     Public Sub NouveauPontPuisNouveauBatiment()
-        Programme.Demarre()
+        Dim Fenetre As Frm_Main = ResultatsTests.Fenetre()
+        Dim Debut As Double = tabStructures(0).GetImpact(Enu_TypeImpact.GWP2, Enu_Phase.TotalAtoD)
         Dim GestionNew = Programme.Methode("Frm_Main", "GestionNew")
         Try
+            ' The former building: 40 x 10 m, 2 floors of 4 m, typed in the Building panel.
+            For Each Saisie In {({"_txt_BuildingLongueurA", "40"}), ({"_txt_BuildingNbFloorA", "2"}), ({"_txt_hfloorA", "4"})}
+                CType(ResultatsTests.Champ(Fenetre, Saisie(0)), TextBox).Text = Saisie(1)
+            Next
+            Assert.Equal(480.0, tabStructures(0).UsePhase.Data.Alat(1))
             tabStructures(0).FileName = IO.Path.Combine(IO.Path.GetTempPath, "essai_ancien.ame")
             Repondre(Of Frm_ChoiceNew)(Sub(F)
                                            F.opt_Pont.Checked = True
@@ -79,10 +85,10 @@ Public Class DemarrageTests
             GestionNew.Invoke(Principale, Nothing)
         End Try
         Assert.Equal(Enu_TypeStructure.Building, tabStructures(0).Type)
-        ' A new building has the default geometry and finite results.
-        Assert.Equal({20.0, 10.0, 1.0}, {tabStructures(0).Longueur, tabStructures(0).Largeur, tabStructures(0).NbFloor})
-        Dim Total As Double = tabStructures(0).GetImpact(Enu_TypeImpact.GWP2, Enu_Phase.TotalAtoD)
-        Assert.False(Double.IsNaN(Total) OrElse Double.IsInfinity(Total))
+        ' A new building has the default geometry and the results of the building made at start.
+        Assert.Equal({20.0, 10.0, 1.0, 3.0}, {tabStructures(0).Longueur, tabStructures(0).Largeur, tabStructures(0).NbFloor, tabStructures(0).UsePhase.Data.hfloor})
+        Assert.Equal(120.0, tabStructures(0).UsePhase.Data.Alat(1))
+        Assert.Equal(Debut, tabStructures(0).GetImpact(Enu_TypeImpact.GWP2, Enu_Phase.TotalAtoD), 6)
     End Sub
 
     <Fact>
