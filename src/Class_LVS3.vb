@@ -274,7 +274,7 @@ Public Class Class_LVS3
         theta_ae_ampl = (temp.Max() - temp.Min()) / 2
         ' The result is an index into Theta_ext, so it is the month number. With ties, the first
         ' coldest month wins.
-        IndexMinTheta_e = Array.IndexOf(Me.Data.Location.Theta_ext, temp.Min())
+        IndexMinTheta_e = Array.IndexOf(Me.Data.Location.Theta_ext, temp.Min(), 1)
 
         ' Ground heat transfer
         Dim Theta_eai(12) As Double
