@@ -93,7 +93,7 @@ Public Class Class_Location
         Next
         ' The sort covers locations already in the list as well as the new ones.
         ListeLocation.Sort(New Class_Comparateur)
-        elt(0) = ""
+        If elt IsNot Nothing Then elt(0) = ""
     End Sub
 
     Public Shared Function Liste(ListeLoc As List(Of Class_Location)) As List(Of String)
