@@ -122,7 +122,7 @@ Public Class Class_parameter
     ''' </summary>
     Public Sub ReadInFile(ByVal FileName As String, ByVal Type As String)
 
-        Dim m As Integer
+        Dim m As Integer = -1
         Dim loop_i As Integer
 
         ' ReadAllLines loads the whole file at once. It throws if the file is missing or cannot be
@@ -133,9 +133,8 @@ Public Class Class_parameter
         Dim i As String = lines(0)
         ' Finds the column whose header cell in the first line equals Type. Char.Parse needs the
         ' separator setting to be exactly one character, or it throws FormatException. If several
-        ' headers match, the loop keeps overwriting m, so the last match wins. If none matches, m
-        ' keeps its default of 0 and column 0 is read as if it were the requested indicator; no
-        ' error is raised.
+        ' headers match, the loop keeps overwriting m, so the last match wins. If none matches, an
+        ' ArgumentException is thrown before any field is touched.
         For loop_i = 0 To i.Split(Char.Parse(My.Settings.Separateur)).Count - 1
             ' The comparison is on the raw cell text, so surrounding spaces or quotes in the
             ' header prevent a match.
@@ -144,6 +143,10 @@ Public Class Class_parameter
 
             End If
         Next
+
+        If m < 0 Then
+            Throw New ArgumentException("Indicator not found in file header: " & Type, "Type")
+        End If
 
         Me.LabelComplet = lines(1).Split(Char.Parse(My.Settings.Separateur))(m)
 
