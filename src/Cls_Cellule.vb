@@ -429,8 +429,10 @@ Public Class Cls_Cellule
             WText = MyGr.MeasureString(Zones(iter).Text, MyFont).Width
             ' Text is centred on xMid with no clipping. A text wider than the zone spills over its
             ' edges.
-            MyGr.DrawString(Zones(iter).Text, MyFont, New SolidBrush(Zones(iter).ForeClr), _
-                            xMid - WText / 2.0F, yMid)
+            Using ZoneBrush As New SolidBrush(Zones(iter).ForeClr)
+                MyGr.DrawString(Zones(iter).Text, MyFont, ZoneBrush, _
+                                xMid - WText / 2.0F, yMid)
+            End Using
 
             'sauvegarde des coordonnees: seulement si on doit utiliser la zone de saisie ?
             'Les coordonnées visent à repérer la zone de saisie
@@ -484,6 +486,7 @@ Public Class Cls_Cellule
 
         End If
 
+        MyPen.Dispose()
     End Sub
     '*********************************************************************************************************************************
     ' DESSIN DES BOUTONS
