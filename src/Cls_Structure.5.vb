@@ -484,10 +484,10 @@ Partial Public Class Cls_Structure
         Impact.ResBrModuleA.ConcreteStructure = ImpactBrConcrete
         Impact.ResBrModuleA.SteelReinforcement = ImpactBrArmatures
         ' The loss transport is split in proportion to mass: 80 t of profiles and 20 t of other
-        ' sections take 80% and 20% of ImpactBrTruck. If both masses are 0, the division gives NaN
-        ' in these two lines, while that term adds 0 to the total.
-        Impact.ResBrModuleA.SteelProfiles = ImpactBrSteelProfiles + (mBrSteelProfiles / (mBrSteelProfiles + mBrSteelOSections)) * ImpactBrTruck
-        Impact.ResBrModuleA.SteelOtherSections = ImpactBrSteelOSections + (mBrSteelOSections / (mBrSteelProfiles + mBrSteelOSections)) * ImpactBrTruck
+        ' sections take 80% and 20% of ImpactBrTruck. If both masses are 0, these two lines take
+        ' no share, as that term adds 0 to the total.
+        Impact.ResBrModuleA.SteelProfiles = ImpactBrSteelProfiles + If(mBrSteelProfiles + mBrSteelOSections = 0, 0, mBrSteelProfiles / (mBrSteelProfiles + mBrSteelOSections)) * ImpactBrTruck
+        Impact.ResBrModuleA.SteelOtherSections = ImpactBrSteelOSections + If(mBrSteelProfiles + mBrSteelOSections = 0, 0, mBrSteelOSections / (mBrSteelProfiles + mBrSteelOSections)) * ImpactBrTruck
         Impact.ResBrModuleA.SteelOtherRebars = ImpactBrSteelORebar
         Impact.ResBrModuleA.SteelStuds = ImpactBrSteelStuds
         Impact.ResBrModuleA.SteelPlates = ImpactBrSteelEndPlates
