@@ -302,8 +302,8 @@ Partial Public Class Cls_Structure
                 mConcreteBeams = 0.0             'kg rebar/m2 d'aire de plancher
                 mConcreteColumns = 0.0             'kg rebar/m2 d'aire de plancher
         End Select
-        ' This runs after the Select, so it applies to every structure type.
-        lSteelTransportAverage = True
+        ' This runs after the Select and applies to every structure type except Building.
+        If TypeX <> Enu_TypeStructure.Building Then lSteelTransportAverage = True
     End Sub
 #End Region
 
