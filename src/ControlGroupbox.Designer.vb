@@ -72,7 +72,7 @@ Partial Class ControlGroupbox
         Me.etq_DaysList.AutoSize = True
         Me.etq_DaysList.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.etq_DaysList.Location = New System.Drawing.Point(3, 43)
-        Me.etq_DaysList.MaximumSize = New System.Drawing.Size(80, 2)
+        Me.etq_DaysList.MaximumSize = New System.Drawing.Size(80, 0)
         Me.etq_DaysList.MinimumSize = New System.Drawing.Size(80, 60)
         Me.etq_DaysList.Name = "etq_DaysList"
         Me.etq_DaysList.Size = New System.Drawing.Size(80, 60)
