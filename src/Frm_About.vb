@@ -166,6 +166,7 @@ Public Class Frm_About
         logoMinBrush.Dispose()
         labelBleuAMBrush.Dispose()
         labelGrisFonceAMBrush.Dispose()
+        labelOrangeECOBrush.Dispose()
 
     End Sub
 
