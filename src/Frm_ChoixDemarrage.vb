@@ -324,6 +324,7 @@ Public Class Frm_ChoixDemarrage
             SzX_Control = DC.MeasureString(temp, MyFont).Width()
         End While
 
+        DC.Dispose()
         Return temp
     End Function
 
