@@ -230,7 +230,7 @@ Public Class Frm_Configuration
             If InfoLogiciel.Societe <> sNewLangue Then l = True
             InfoLogiciel.Societe = sNewLangue
             '-----------------------------------------------------------------------------------------
-            sNewLangue = tabAbbrege(lst_Langue.Items.IndexOf(lst_Langue.Text))
+            If lst_Langue.Items.IndexOf(lst_Langue.Text) < 0 Then sNewLangue = InfoLogiciel.Langue Else sNewLangue = tabAbbrege(lst_Langue.Items.IndexOf(lst_Langue.Text))
             If InfoLogiciel.Langue <> sNewLangue Then
                 '-------------------------------------------------------------------------------------
                 lChoixLangueGUI = True
@@ -242,7 +242,7 @@ Public Class Frm_Configuration
                 Frm_Main.Tag = InfoLogiciel.Langue
             End If
             '-----------------------------------------------------------------------------------------
-            sNewLangue = tabAbbregeNDC(lst_LangueNDC.Items.IndexOf(lst_LangueNDC.Text))
+            If lst_LangueNDC.Items.IndexOf(lst_LangueNDC.Text) < 0 Then sNewLangue = InfoLogiciel.LangueNote Else sNewLangue = tabAbbregeNDC(lst_LangueNDC.Items.IndexOf(lst_LangueNDC.Text))
             If InfoLogiciel.LangueNote <> sNewLangue Then
                 l = True
                 InfoLogiciel.LangueNote = sNewLangue
@@ -333,6 +333,7 @@ Public Class Frm_Configuration
         While Longueur > L
             '-----------------------------------------------------------------------------------------
             NewScan = Repertoire.IndexOf(Sep, NewScan + 1)
+            If NewScan < 0 Then Exit While
             myNewRep = Repertoire.Substring(0, Scan) & Sep & "..." & Sep & Repertoire.Substring(NewScan + 1)
             Longueur = MyGr.MeasureString(myNewRep, MyFont).Width
             '-----------------------------------------------------------------------------------------
