@@ -254,6 +254,7 @@ Public Class Frm_EditeBaseBacs
             AffType = Enu_TypeFloor.PreFabricated
         End If
 
+        If txt_Saisie.Visible Then GestionOutSaisie()
         If OldAffType <> AffType Then
             CellEnCours.Clear()
             ZoneEnCours.Clear()
@@ -504,13 +505,17 @@ Public Class Frm_EditeBaseBacs
             If IndexBtn <> -1 AndAlso (Not (IndexCellOld = IndexCell) Or Not (IndexBtnOld = IndexBtn)) Then
                 ' passage d'un bouton à un autre bouton ds la même cellule
                 MyCells(IndexCell).SelectBtn(IndexBtn)
-                MyCells(IndexCell).ReDrawBtn(Pan_Work.CreateGraphics, yTopREF, IndexBtn)
+                Using MyGr As Graphics = Pan_Work.CreateGraphics
+                    MyCells(IndexCell).ReDrawBtn(MyGr, yTopREF, IndexBtn)
+                End Using
             End If
 
             If IndexZone <> -1 Then
                 If MyCells(IndexCell).IsZoneSaisie(IndexZone) Then
                     Me.Cursor = Cursors.IBeam
-                    MyCells(IndexCell).HighlightZone(Pan_Work.CreateGraphics, yTopREF, IndexZone)
+                    Using MyGr As Graphics = Pan_Work.CreateGraphics
+                        MyCells(IndexCell).HighlightZone(MyGr, yTopREF, IndexZone)
+                    End Using
                     ' CellEnCours and ZoneEnCours act as a queue of highlighted zones.
                     ' VideTopEnCours un-highlights and drops the oldest entry.
                     If Not (CellEnCours.Contains(IndexCell) And ZoneEnCours.Contains(IndexZone)) Then
@@ -532,7 +537,9 @@ Public Class Frm_EditeBaseBacs
 
         If (IndexBtnOld <> -1) AndAlso (Not (IndexBtn = IndexBtnOld) Or Not (IndexCellOld = IndexCell)) Then
             MyCells(IndexCellOld).UnSelectBtn(IndexBtnOld)
-            MyCells(IndexCellOld).ReDrawBtn(Pan_Work.CreateGraphics, yTopREF, IndexBtnOld)
+            Using MyGr As Graphics = Pan_Work.CreateGraphics
+                MyCells(IndexCellOld).ReDrawBtn(MyGr, yTopREF, IndexBtnOld)
+            End Using
         End If
 
 
@@ -550,6 +557,7 @@ Public Class Frm_EditeBaseBacs
                 Dim MyGr As Graphics = Pan_Work.CreateGraphics
                 MyCells(ICell).UnHighlightZone(MyGr, yTopREF, IZone)
                 MyCells(ICell).RedrawBordures(MyGr, yTopREF)
+                MyGr.Dispose()
             End If
             CellEnCours.RemoveAt(0)
             ZoneEnCours.RemoveAt(0)
@@ -686,7 +694,7 @@ Public Class Frm_EditeBaseBacs
                     End Select
                 End If
 
-                If IndexZone > -1 Then
+                If IndexZone > -1 AndAlso MyCells(IndexCell).IsZoneSaisie(IndexZone) Then
                     MyCells(IndexCell).IndexActionZone(IndexZone, IndexBac, IndexEp)
                     txt_Saisie.Left = MyCells(IndexCell).ZoneLeft(IndexZone)
                     txt_Saisie.Top = MyCells(IndexCell).ZoneTop(IndexZone)
@@ -721,6 +729,11 @@ Public Class Frm_EditeBaseBacs
 
     End Sub
 
+    Private Sub GestionMenusClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.ToolStripDropDownClosedEventArgs) _
+                    Handles CxtMnu_GestionBac.Closed, CxtMnu_GestionEpaisseur.Closed, CxtMnu_AddBac.Closed
+        CType(sender, ContextMenuStrip).Tag = "Off"
+    End Sub
+
     Private Sub GestionMouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Pan_Work.MouseClick
 
     End Sub
@@ -729,7 +742,9 @@ Public Class Frm_EditeBaseBacs
         txt_Saisie.Visible = False
         ' Lets the hidden edit box clear from the screen before the cell is redrawn underneath it.
         Application.DoEvents()
-        MyCells(IndexCellSaisie).ReDraw(Pan_Work.CreateGraphics, MyFontFrm, yTopREF, Pan_Work.BackColor)
+        Using MyGr As Graphics = Pan_Work.CreateGraphics
+            MyCells(IndexCellSaisie).ReDraw(MyGr, MyFontFrm, yTopREF, Pan_Work.BackColor)
+        End Using
     End Sub
 
     Private Sub Frm_EditeBaseBacs_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
@@ -797,11 +812,10 @@ Public Class Frm_EditeBaseBacs
     End Sub
 
     Private Sub MnuDeleteEp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnuDeleteEp.Click
-        ' Removal is by value. List.Remove takes out the first equal entry, which is the one at
-        ' IndexEp only if no earlier thickness holds the same value. The mSurf line below works
-        ' the same way on the mass list.
-        MyBacs(IndexBac).Epaisseur.Remove(MyBacs(IndexBac).Epaisseur(IndexEp))
-        MyBacs(IndexBac).mSurf.Remove(MyBacs(IndexBac).mSurf(IndexEp))
+        ' Removal is by index, so the thickness at IndexEp and the mass at the same index are
+        ' taken out together.
+        MyBacs(IndexBac).Epaisseur.RemoveAt(IndexEp)
+        MyBacs(IndexBac).mSurf.RemoveAt(IndexEp)
         ReInitIndex()
         PrepareAffichage(AffType)
         Pan_Work.Invalidate()
@@ -908,6 +922,8 @@ Public Class Frm_EditeBaseBacs
                 End Select
 
 
+            Else
+                Me.Close()
             End If
         End If
     End Sub
@@ -939,7 +955,10 @@ Public Class Frm_EditeBaseBacs
             VScrol.LargeChange = (CumH - Pan_Work.ClientRectangle.Height) / 5
             VScrol.SmallChange = VScrol.LargeChange / 2
             VScrol.Maximum = (CumH - Pan_Work.ClientRectangle.Height + Me.VerticalScroll.LargeChange) * 1.2
+            If -yTopREF > VScrol.Maximum - VScrol.LargeChange + 1 Then yTopREF = -(VScrol.Maximum - VScrol.LargeChange + 1)
             VScrol.Value = -yTopREF
+        Else
+            yTopREF = 0
         End If
     End Sub
 
@@ -1017,7 +1036,9 @@ Public Class Frm_EditeBaseBacs
         GradBrush.Dispose()
         Dim HText As Single = MyGr.MeasureString(Text, MyFont).Height
         Dim wText As Single = MyGr.MeasureString(Text, MyFont).Width
-        MyGr.DrawString(Text, MyFont, New SolidBrush(ClrText), (Limites.Width - wText) / 2, (Limites.Height - HText) / 2)
+        Using TextBrush As New SolidBrush(ClrText)
+            MyGr.DrawString(Text, MyFont, TextBrush, (Limites.Width - wText) / 2, (Limites.Height - HText) / 2)
+        End Using
     End Sub
 
     Private Sub GestionButtons_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) _
