@@ -52,6 +52,7 @@ Public Class Frm_Location
         WPANVARIABLESMONTH = Val_WPANVARIABLESMONTH
         ESPPANELS = Val_ESPPANELS
         WPANLABEL = 240
+        TOPSOLUTION = Val_TOPSOLUTION
         BORDM = 0
         Bloc = Val_Bloc
         ' Creation
