@@ -112,7 +112,7 @@ Partial Class Frm_Main
         Me.Controls.Add(Me.MenuStrip1)
         Me.Controls.Add(Me.Pan_Floors)
         Me.HelpProvider.SetHelpNavigator(Me, System.Windows.Forms.HelpNavigator.TopicId)
-        Me.HelpProvider.SetHelpString(Me, "20")
+        Me.HelpProvider.SetHelpKeyword(Me, "20")
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
         Me.MainMenuStrip = Me.MenuStrip1
         Me.MinimumSize = New System.Drawing.Size(840, HLPIDXRESULT)
