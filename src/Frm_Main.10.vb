@@ -86,6 +86,7 @@ Partial Public Class Frm_Main
         Dim lModif As Boolean = False
         Dim lBoolSteelMeth As Boolean
         For i = 0 To NbSolutions - 1
+            lModif = False
             If Not MyStructures(i).RatioSteelTrain = tabStructures(i).RatioSteelTrain Then
                 lModif = True
             End If
