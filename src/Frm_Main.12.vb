@@ -139,7 +139,7 @@ Partial Public Class Frm_Main
         If lBuild Then Exit Sub
 
         Code = ValideSaisieTextBoxForm(sender.name, sender.text, False, True, 0, False, 0, Enu_TypeVariable.Distance, _
-        ScalUnitDistance(indUnitDistance), DigitUnitMasse(indUnitDistance), " " & tabUnitDistance(indUnitDistance), _
+        ScalUnitDistance(indUnitDistance), DigitUnitDistance(indUnitDistance), " " & tabUnitDistance(indUnitDistance), _
         valSI, True)
 
         If Code <> CODEOK Then
@@ -170,7 +170,7 @@ Partial Public Class Frm_Main
         If lBuild Then Exit Sub
 
         Code = ValideSaisieTextBoxForm(sender.name, sender.text, False, True, 0, False, 0, Enu_TypeVariable.Distance, _
-        ScalUnitDistance(indUnitDistance), DigitUnitMasse(indUnitDistance), " " & tabUnitDistance(indUnitDistance), _
+        ScalUnitDistance(indUnitDistance), DigitUnitDistance(indUnitDistance), " " & tabUnitDistance(indUnitDistance), _
         valSI, True)
 
         If Code <> CODEOK Then
