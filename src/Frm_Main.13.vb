@@ -88,13 +88,13 @@ Partial Public Class Frm_Main
             sender.forecolor = ColorOK
             Select Case sender.name
                 Case txt_TransportConcreteDMixerA.Name
-                    MyStructures(0).dConcreteMixer = dSaisie * kUnitMasse(indUnitMasse)
+                    MyStructures(0).dConcreteMixer = dSaisie * kUnitDistance(indUnitDistance)
                 Case txt_TransportConcreteDMixerB.Name
-                    MyStructures(1).dConcreteMixer = dSaisie * kUnitMasse(indUnitMasse)
+                    MyStructures(1).dConcreteMixer = dSaisie * kUnitDistance(indUnitDistance)
                 Case txt_TransportConcreteDRegularA.Name
-                    MyStructures(0).dConcreteRegular = dSaisie * kUnitMasse(indUnitMasse)
+                    MyStructures(0).dConcreteRegular = dSaisie * kUnitDistance(indUnitDistance)
                 Case txt_TransportConcreteDRegularB.Name
-                    MyStructures(1).dConcreteRegular = dSaisie * kUnitMasse(indUnitMasse)
+                    MyStructures(1).dConcreteRegular = dSaisie * kUnitDistance(indUnitDistance)
             End Select
         End If
 
