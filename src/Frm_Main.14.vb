@@ -423,13 +423,12 @@ Partial Public Class Frm_Main
             ' Roof area is one footprint minus the void; with the numbers above it is 800 - 50 =
             ' 750. These values are written to structure 0 only.
             tabStructures(0).UsePhase.Data.Aroof = tabStructures(0).UsePhase.Data.lb * tabStructures(0).UsePhase.Data.wb - tabStructures(0).UsePhase.Data.lb0 * tabStructures(0).UsePhase.Data.wb0
-            tabStructures(0).UsePhase.Data.Aconditionedarea = (tabStructures(Indice).UsePhase.Data.nbfl + 1) * (tabStructures(0).UsePhase.Data.lb * tabStructures(0).UsePhase.Data.wb - tabStructures(0).UsePhase.Data.lb0 * tabStructures(0).UsePhase.Data.wb0)
+            tabStructures(0).UsePhase.Data.Aconditionedarea = (tabStructures(0).UsePhase.Data.nbfl + 1) * (tabStructures(0).UsePhase.Data.lb * tabStructures(0).UsePhase.Data.wb - tabStructures(0).UsePhase.Data.lb0 * tabStructures(0).UsePhase.Data.wb0)
         End If
 
-        ' This box is shared by both solutions; MAJ_AreaDefault runs A then B, so in expert
-        ' two-solution mode B's value is the one left displayed. The Double is converted
-        ' implicitly and unformatted, unlike the line below.
-        txt_Aconditionedareas.Text = SurfaceCalculee
+        ' This box shows structure 0's conditioned area, so only solution A's value goes in it.
+        ' The Double is converted implicitly and unformatted, unlike the line below.
+        If Indice = 0 Then txt_Aconditionedareas.Text = SurfaceCalculee
         TxtAreaDefaut.text = GetStringInUnit(SurfaceCalculee, Enu_TypeVariable.Surface, 4, 1, False, False)
         ' Shows the stored floor area as is, converted implicitly and unformatted, which may
         ' differ from the computed default when the user area is chosen.
