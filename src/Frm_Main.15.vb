@@ -16,6 +16,8 @@ Partial Public Class Frm_Main
         g = TxtB.CreateGraphics
         p = New Pen(Couleur)
         g.DrawLine(p, 0, 0, 0, TxtB.Width)
+        p.Dispose()
+        g.Dispose()
     End Sub
 
 
