@@ -142,6 +142,7 @@ Partial Public Class Frm_Main
         RectangleHeight = e.Graphics.MeasureString("X", MyFont).Height * ComText.Count * 1.1F
 
         DrawComment(e.Graphics, ComText, MyFont, RectangleWidth, RectangleHeight)
+        MyFont.Dispose()
     End Sub
 
     Private Sub DrawComment(ByVal MyGr As Graphics, ByVal Chaine As List(Of String), ByVal MyFont As Font, ByVal sWI As Single, ByVal sHi As Single)
@@ -168,7 +169,7 @@ Partial Public Class Frm_Main
 
             ptX = ((img_Comment.ClientRectangle.Width / 2) - (MyGr.MeasureString(Chaine(i), MyFont).Width / 2))
             ptY = ptY + Height
-            MyGr.DrawString(Chaine(i), MyFont, New System.Drawing.SolidBrush(Color.Black), ptX, ptY)
+            MyGr.DrawString(Chaine(i), MyFont, Brushes.Black, ptX, ptY)
 
         Next
     End Sub
@@ -561,12 +562,16 @@ Partial Public Class Frm_Main
 
         ptX = (Limites.Width - ptX1) / 2
         ptY = (Limites.Height - ptY1) / 2
-        MyGr.DrawString(Text, MyFont, New System.Drawing.SolidBrush(ClrText), ptX, ptY)
+        Using MyTextBrush As New System.Drawing.SolidBrush(ClrText)
+            MyGr.DrawString(Text, MyFont, MyTextBrush, ptX, ptY)
+        End Using
 
         ' Limites.Height - ptY equals ptY plus the text height, the bottom of the text box. The
         ' line spans exactly the text width, from ptX to Width - ptX.
         If lDejaTouche Then
-            MyGr.DrawLine(New Pen(ClrText), ptX, Limites.Height - ptY, Limites.Width - ptX, Limites.Height - ptY)
+            Using MyPen As New Pen(ClrText)
+                MyGr.DrawLine(MyPen, ptX, Limites.Height - ptY, Limites.Width - ptX, Limites.Height - ptY)
+            End Using
         End If
     End Sub
 
