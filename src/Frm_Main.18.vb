@@ -58,7 +58,9 @@ Partial Public Class Frm_Main
 
         ' The text is centred in both directions. For example, a width of 200 and a text width of
         ' 80 start the text at x = 60.
-        MyGr.DrawString(Text, MyFont, New SolidBrush(ClrText), (Limites.Width - Largeur) / 2, ((Limites.Height - Hauteur) / 2))
+        Using Brush_Text As New SolidBrush(ClrText)
+            MyGr.DrawString(Text, MyFont, Brush_Text, (Limites.Width - Largeur) / 2, ((Limites.Height - Hauteur) / 2))
+        End Using
     End Sub
 
 
