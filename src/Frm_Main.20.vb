@@ -7,6 +7,8 @@ Imports DRATATIA.Class_Data
 Partial Public Class Frm_Main
     Inherits Form
 
+    Private lOccHandlersHooked As Boolean = False
+
 #Region "GESTION LANGUE"
 
     ''' <summary>
@@ -176,6 +178,7 @@ Partial Public Class Frm_Main
                 controlGb.etq_GainUnit.Text = Bloc.Item("ETQGAINUNIT")
 
 
+                If Not lOccHandlersHooked Then
                 'txt From
                 AddHandler controlGb.txt_from1.MouseEnter, AddressOf MouseEnterObjectUsePhaseControlGroupbox
                 AddHandler controlGb.txt_from1.MouseLeave, AddressOf MouseLeaveObjectUsePhaseControlGroupbox
@@ -232,7 +235,9 @@ Partial Public Class Frm_Main
                 AddHandler controlGb.txt_gain3.Enter, AddressOf GestionEnterObjectUsePhaseControlGroupbox
                 AddHandler controlGb.txt_gain3.Leave, AddressOf GestionLeaveObjectUsePhaseControlGroupbox
                 AddHandler controlGb.txt_gain3.TextChanged, AddressOf txt_GainControlGroupbox_TextChanged
+                End If
             Next
+            lOccHandlersHooked = True
 
             ' The day-list caption follows the groupbox's Dates value: the MtoF boxes get the MTOF
             ' text and the StoS boxes get the STOS text.
