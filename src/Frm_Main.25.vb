@@ -104,13 +104,14 @@ Partial Public Class Frm_Main
 
 #Region "couleur en jaune si l'utilisateur touche a qq chose dans la géométrie "
     ''' <summary>
-    ''' Building areas and the kitchen/other shares. Only a lower bound of 0 is passed with its flag
-    ''' on.
+    ''' Building areas and the kitchen/other shares. A lower bound of 0 is passed with its flag on;
+    ''' the kitchen/other shares also get an upper bound of 100.
     ''' </summary>
     Private Sub txt_FacadeGeometryVar_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_Aconditionedareas.TextChanged, txt_Aslopedroof.TextChanged, txt_Aroof.TextChanged, txt_AextFloor.TextChanged, txt_Aroofopening.TextChanged, txt_Aotherconditionedarea.TextChanged, txt_Akitch.TextChanged
         If lBuild Then Exit Sub
         Dim newValue As Double
-        Dim Retour As Integer = ValideSaisieTextBoxForm(sender.name, sender.text, False, True, 0.0#, False, 0.0#, Enu_TypeVariable.SansDimension, 3, 1, "", newValue, True)
+        Dim bPourcentage As Boolean = (sender.name = txt_Akitch.Name OrElse sender.name = txt_Aotherconditionedarea.Name)
+        Dim Retour As Integer = ValideSaisieTextBoxForm(sender.name, sender.text, False, True, 0.0#, bPourcentage, 100.0#, Enu_TypeVariable.SansDimension, 3, 1, "", newValue, True)
         If Retour <> 0 Then
             sender.ForeColor = ColorError
             Exit Sub
