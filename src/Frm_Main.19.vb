@@ -305,6 +305,7 @@ Partial Public Class Frm_Main
             cmb_Climat.DataSource = ListeClimat
             PutReadOnly(txt_alphasc, True)
             PutReadOnly(txt_deltathetaer, True)
+            PutReadOnly(txt_Cm, True)
             Call InitComboValue(cmb_Color, ListeShaderColor)
 
             Pan_UsePhaseEnv.Tag = Bloc.Item("PANUSEPHASEENV")
