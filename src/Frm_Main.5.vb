@@ -188,8 +188,6 @@ Partial Public Class Frm_Main
             etq_StructureBridgeConcArmatures.Text = dic("STRBRIDGECARM")       '"Armatures"
 
             'Legende
-            etq_StructureBridgeConcGrade.Text = dic("CONCRETEGRADE")
-            etq_StructureBridgeConcType.Text = dic("CONCRETETYPE")
             etq_StructureBridgeConcMass.Text = dic("CONCRETEMASS")        '"Masse Béton"
             etq_StructureBridgeTotal.Text = dic("TSTRUCTURE")          '"Masse Total Structure"
 
