@@ -67,7 +67,7 @@ Partial Public Class Frm_Main
         Pan_StructureWoodLabels.Left = MyLeft
         Pan_TransportSteelLabels.Left = MyLeft
         Pan_TransportConcreteLabels.Left = MyLeft
-        Pan_StructureWoodLabels.Left = MyLeft
+        Pan_TransportWoodLabels.Left = MyLeft
 
         'Position horizontale début panneau saisie
         MyLeft = Pan_ProjetLabels.Left + WAllLabelsPan + 6
@@ -314,7 +314,7 @@ Partial Public Class Frm_Main
         Pan_StructureBridgeConcreteLabels.Top = MyTop
         Pan_StructureBridgeConcreteVariables1.Top = MyTop
         Pan_StructureBridgeConcreteVariables2.Top = MyTop
-        Pan_UnitsStructureConcrete.Top = MyTop
+        Pan_UnitsStructureBridgeConcrete.Top = MyTop
 
         MyTop += Pan_StructureBridgeConcreteLabels.Height + 2
         Pan_StructureBridgeTotal.Top = MyTop
