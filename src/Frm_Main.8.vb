@@ -312,8 +312,8 @@ Partial Public Class Frm_Main
         AffichePanOptionsPost()
     End Sub
     Private Sub AffichePanelEnCours()
-        ' Layout is suspended while panels are hidden, resized and filled, and the form is resumed
-        ' once at the end.
+        ' Layout is suspended while panels are hidden, resized and filled, and the building panel
+        ' and the form are resumed once at the end.
         Me.SuspendLayout()
         Pan_Building.SuspendLayout()
 
@@ -402,6 +402,7 @@ Partial Public Class Frm_Main
         ' Gestion de la tabulation pour le panneau en cours
         GestionTabStop()
         PreparePanelInfos()
+        Pan_Building.ResumeLayout()
         Me.ResumeLayout()
     End Sub
     ''' <summary>
