@@ -402,7 +402,9 @@ Partial Public Class Frm_OptionsParametres
 
         ' Selected items are painted in AMGreenAM over the default background.
         If (e.State And DrawItemState.Selected) = DrawItemState.Selected Then
-            e.Graphics.FillRectangle(New SolidBrush(AMGreenAM), e.Bounds)
+            Using selBrush As New SolidBrush(AMGreenAM)
+                e.Graphics.FillRectangle(selBrush, e.Bounds)
+            End Using
         End If
 
         ' DrawItem can be raised with Index -1 when there is no item to draw, so only the
