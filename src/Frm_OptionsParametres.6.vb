@@ -75,10 +75,10 @@ Partial Public Class Frm_OptionsParametres
 
 
     ''' <summary>
-    ''' Runs on every selection change, including one that leaves SelectedIndex at -1; the impact
-    ''' display and the second use-phase display both take that index.
+    ''' Runs on every selection change; one that leaves SelectedIndex at -1 shows nothing.
     ''' </summary>
     Private Sub ListBox1_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles ListBox1.SelectedIndexChanged
+        If ListBox1.SelectedIndex < 0 Then Exit Sub
         EtatInfo = Enu_EtatInfo.Vide
         AfficheInfoListbox()
         AfficherVariablesImpact(ListBox1.SelectedIndex)
