@@ -144,11 +144,11 @@ Partial Public Class Frm_OptionsParametres
                 kConvUnit = kUnitGWP(indUnitGWP) / kUnitMasse(indUnitMasse)
                 strUnit = " " & tabUnitGWP(indUnitGWP) & "/" & tabUnitMasse(indUnitMasse)
             Case txt_AConcretePEC.Name
-                kConvUnit = kUnitGWP(indUnitPEC) / kUnitMasse(indUnitMasse) / kUnitDensite(indUnitDensite)
-                strUnit = " " & tabUnitGWP(indUnitPEC) & "/" & tabUnitMasse(indUnitMasse) & "/" & tabUnitDensite(indUnitDensite)
+                kConvUnit = kUnitPEC(indUnitPEC) / kUnitMasse(indUnitMasse) / kUnitDensite(indUnitDensite)
+                strUnit = " " & tabUnitPEC(indUnitPEC) & "/" & tabUnitMasse(indUnitMasse) & "/" & tabUnitDensite(indUnitDensite)
             Case txt_BConcretePEC.Name
-                kConvUnit = kUnitGWP(indUnitPEC) / kUnitMasse(indUnitMasse)
-                strUnit = " " & tabUnitGWP(indUnitPEC) & "/" & tabUnitMasse(indUnitMasse)
+                kConvUnit = kUnitPEC(indUnitPEC) / kUnitMasse(indUnitMasse)
+                strUnit = " " & tabUnitPEC(indUnitPEC) & "/" & tabUnitMasse(indUnitMasse)
             Case txt_AConcreteRho.Name
                 ' A rho is a density over density ratio, so it needs no conversion.
                 kConvUnit = 1
