@@ -324,7 +324,7 @@ Partial Public Class Frm_OptionsParametres
 
         '1) Validation de la saisie utilisateur
         '--------------------------------------
-        lErr = ValideSaisieTextBoxForm(sender.name, sender.text, False, True, (0 / lfact), False, 0, ScalUnitGWP(indUnitPEC), DigitUnitPEC(indUnitPEC), " " + tabUnitMasse(indUnitPEC) + "/t", lVal, True)
+        lErr = ValideSaisieTextBoxForm(sender.name, sender.text, False, True, (0 / lfact), False, 0, ScalUnitPEC(indUnitPEC), DigitUnitPEC(indUnitPEC), " " + tabUnitMasse(indUnitPEC) + "/t", lVal, True)
 
         'Mise à jour des constantes
         If lErr <> 0 Then 'Couleur si validé
