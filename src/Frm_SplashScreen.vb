@@ -112,6 +112,8 @@ Public Class Frm_SplashScreen
         MyBrushFG.Dispose()
         AMBrushAMWhite.Dispose()
         AMBrushAMBlack.Dispose()
+        AMBrushAMBlue.Dispose()
+        AMBrushECOWhite.Dispose()
     End Sub
 
 #End Region
