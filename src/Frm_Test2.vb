@@ -60,7 +60,7 @@ Public Class Frm_Test2
     End Sub
     Private Sub txt_LargeChange_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txt_LargeChange.TextChanged
         Dim value As Integer
-        If Integer.TryParse(txt_LargeChange.Text, value) Then
+        If Integer.TryParse(txt_LargeChange.Text, value) AndAlso value >= 0 Then
             VScrollBar1.LargeChange = value
         End If
     End Sub
@@ -72,7 +72,7 @@ Public Class Frm_Test2
     End Sub
     Private Sub txt_SmallChange_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txt_SmallChange.TextChanged
         Dim value As Integer
-        If Integer.TryParse(txt_SmallChange.Text, value) Then
+        If Integer.TryParse(txt_SmallChange.Text, value) AndAlso value >= 0 Then
             VScrollBar1.SmallChange = value
         End If
     End Sub
