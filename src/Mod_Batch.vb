@@ -150,7 +150,7 @@ Module Mod_Batch
                 tamp_string = "     " + dicCategorie(tabCatIAff(p)(C)) + " = "
                 For s = 0 To NbSolutions - 1
                     tamp_string += " " + GetStringInUnit(tabImp(s)(Enu_TypeImpact.PEC)(tabPhases(p)) _
-                                                          (tabCatIAff(p)(C)), Enu_TypeVariable.GWP, False, False)
+                                                          (tabCatIAff(p)(C)), Enu_TypeVariable.PEC, False, False)
                 Next
                 Lines.Add(tamp_string)
             Next
