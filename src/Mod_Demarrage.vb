@@ -35,10 +35,12 @@ Module Mod_Demarrage
                     Application.Run(Frm_Main)
                 End If
             Case EnuModeLogiciel.Batch
-                Initialise_DRATATIA()
-                ' Batch mode shows no window. It loads the file given as argument and saves the
-                ' first structure's result to the same path.
-                Mod_Batch.SaveResult(tabStructures(0), FichierDefaut)
+                If lOK Then
+                    Initialise_DRATATIA()
+                    ' Batch mode shows no window. It loads the file given as argument and saves the
+                    ' first structure's result to the same path.
+                    Mod_Batch.SaveResult(tabStructures(0), FichierDefaut)
+                End If
             Case EnuModeLogiciel.Edit
                 Initialise_DRATATIA()
                 Mod_NoteDeCalcul.AAA_EditionNOTEdeCALCUL(False)
@@ -209,7 +211,7 @@ Module Mod_Demarrage
                 If nbMots > 0 Then
                     Mot1 = infos(1).Substring(0, Math.Min(4, infos(1).Length)).ToUpper
                     lParam = (nbMots > 1)
-                    If lParam Then Mot2 = infos(2).ToUpper
+                    If lParam Then Mot2 = infos(2).ToUpper Else Mot2 = ""
                     Select Case Mot1
                         Case "STAR"
                             Select Case Mot2.Substring(0, Math.Min(4, Mot2.Length)).ToUpper
