@@ -143,7 +143,7 @@ Partial Module Mod_NoteDeCalcul
         ' Only the grand total row gets a background fill.
         InitialiseLigne(3, HLIGNETABLE, hLigneTab, True, False, True)
         AddCellule(tabl(0), 15, PositionTexteInCell.Gauche, "\G" & BlocRes("TOTMODULEA") & "\g")
-        AddCellule(tabl(1), 14, PositionTexteInCell.Centre, Mod_Outils.GetStringInUnit(MyBat.MasseTotaleBeton + MyBat.MasseTotaleAcierProduit, Mod_Outils.Enu_TypeVariable.Masse, False, True))
+        AddCellule(tabl(1), 14, PositionTexteInCell.Centre, Mod_Outils.GetStringInUnit(MyBat.MasseTotaleBeton + MyBat.MasseTotaleAcierProduit + MyBat.MasseTotaleBois, Mod_Outils.Enu_TypeVariable.Masse, False, True))
         AddCellule(tabl(2), 14, PositionTexteInCell.Centre, Mod_Outils.GetStringInUnit(myImpact.ResModuleA.Total, CType(TypeImpact + 11, Mod_Outils.Enu_TypeVariable), False, True))
 
         FinTableau()
