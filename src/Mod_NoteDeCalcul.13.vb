@@ -127,10 +127,10 @@ Partial Module Mod_NoteDeCalcul
             ' Qtr_roof is overwritten each month, not added up. It only holds this month's roof
             ' loss, clipped at zero, to feed the line below.
             Qtr_roof = Max(0.0, MyBat.UsePhase.ResultHeating.Qtr_roof(iter))
-            ' The roof column adds, for each month, the larger of the clipped flat-roof loss and
-            ' the pitched-roof loss. Because Qtr_roof is never below zero, a month never adds less
-            ' than zero. Example: roof 5 and pitched 3 adds 5; roof -2 and pitched 4 adds 4.
-            Qtr_Pitchroof += Max(Qtr_roof, MyBat.UsePhase.ResultHeating.Qtr_pitchedroof(iter))
+            ' The roof column adds, for each month, the clipped flat-roof loss and the clipped
+            ' pitched-roof loss. Because both are never below zero, a month never adds less
+            ' than zero. Example: roof 5 and pitched 3 adds 8; roof -2 and pitched 4 adds 4.
+            Qtr_Pitchroof += Qtr_roof + Max(0.0, MyBat.UsePhase.ResultHeating.Qtr_pitchedroof(iter))
             Qtr_Ground += Max(0.0, MyBat.UsePhase.ResultHeating.Qtr_ground(iter))
             ' The total is clipped on its own monthly values. It need not equal the sum of the
             ' five columns printed beside it: a month with walls -3 and glazing 5 adds 5 to the
