@@ -286,13 +286,13 @@ Partial Module Mod_NoteDeCalcul
       AddCellule(tabLargeurs(j + 1), 4, PositionTexteInCell.Centre, GetStringInUnit(MyBat(j).mConcreteArmatures, Enu_TypeVariable.Masse, False, True))
     Next
 
-    ' Each solution's total adds the floor mass to the structure mass.
+    ' Each solution's total is the structure mass alone, without the floor mass.
     InitialiseLigne(3, HLIGNEENTETETABLE, SommeLargeurs, True, False, True)
-    AddCellule(tabLargeurs(0), 5, PositionTexteInCell.Gauche, "\G\I\1" & Bloc("BUILDTMASS") & " (" & tabUnitMasse(indUnitMasse) & ") \g\i\0")
+    AddCellule(tabLargeurs(0), 5, PositionTexteInCell.Gauche, "\G\I\1" & Bloc("BRIDGTMASS") & " (" & tabUnitMasse(indUnitMasse) & ") \g\i\0")
 
     For j = 0 To 1
-      ' Same sum as the single-building total line, computed per column.
-      AddCellule(tabLargeurs(j + 1), 4, PositionTexteInCell.Centre, GetStringInUnit(MyBat(j).MasseTotaleStructure + MyBat(j).MasseTotalePlancher, Enu_TypeVariable.Masse, False, True))
+      ' Same value as the single-bridge total line, computed per column.
+      AddCellule(tabLargeurs(j + 1), 4, PositionTexteInCell.Centre, GetStringInUnit(MyBat(j).MasseTotaleStructure, Enu_TypeVariable.Masse, False, True))
     Next
     FinTableau()
 
