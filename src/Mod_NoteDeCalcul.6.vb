@@ -127,7 +127,7 @@ Partial Module Mod_NoteDeCalcul
         ProfilLargeurcolonne(6) = 12
 
         ' The total width is 26 + 4 × 10 + 2 × 12 = 90, and every data row is opened with this
-        ' width. The header row is opened with 80 instead.
+        ' width. The header row is opened with it too.
         LCOL2 = ProfilLargeurcolonne.Sum
 
         ' Un petit saut de ligne
@@ -141,7 +141,7 @@ Partial Module Mod_NoteDeCalcul
         AddLigneNDC("\TABLEAU 5")
         ' The header row gives each life-cycle module and each total a shaded cell over its
         ' column.
-        InitialiseLigne(Profiltableau, HLIGNETABLE, 80, False, False, False)
+        InitialiseLigne(Profiltableau, HLIGNETABLE, LCOL2, False, False, False)
 
         AddCellule(ProfilLargeurcolonne(0), 0, PositionTexteInCell.Centre, "")
         AddCelluleFond(ProfilLargeurcolonne(1), 7, PositionTexteInCell.Centre, BlocRes("MODULEA"))
