@@ -406,7 +406,7 @@ Partial Module Mod_NoteDeCalcul
         If Not ImpactA = 0 Or Not ImpactB = 0 Or Not ImpactC = 0 Or Not ImpactD = 0 Then
             Select Case TypeImpact
                 ' These four indicators get a fixed English title instead of their LabelComplet.
-                Case Enu_TypeImpact.REN_PED_RAW
+                Case Enu_TypeImpact.REN_PED_EXCL_RAW
                     AddTitre(2, "Use of ren. prim. nrg. excl. ren. prim. nrg. res. used as raw mat.")
                 Case Enu_TypeImpact.REN_PED
                     AddTitre(2, "Total use of renewable primary energy")
