@@ -266,7 +266,7 @@ Module Mod_Outils
         Res = RepRec & IO.Path.DirectorySeparatorChar & Racine
         ListFichier = System.IO.Directory.GetFiles(RepRec, "*.LNG")
         For Each Fichier As String In ListFichier
-            ind = Fichier.IndexOf(".LNG")
+            ind = Fichier.IndexOf(".LNG", StringComparison.OrdinalIgnoreCase)
             ' A name ending in "_XX.LNG", the form GetFileLNGNameConfig builds, gives a two-letter
             ' abbreviation and the prefix before "_". Any other name is read as a one-letter
             ' abbreviation after a one-character separator.
@@ -1022,9 +1022,9 @@ Module Mod_Outils
         ValNum = CDbl(TempChaine)
 
         ' DeltaEps widens the limits by a relative amount: ValMin 10 with DeltaEps 0.01 accepts
-        ' 9.9 and rejects 9.89. For a negative limit the same scaling moves it inward, so ValMin
-        ' -10 accepts values only down to -9.9.
-        If (lValMin And ValNum < ValMin * (1 - DeltaEps)) Then
+        ' 9.9 and rejects 9.89. For a negative limit the margin is taken on its magnitude, so ValMin
+        ' -10 accepts values down to -10.1.
+        If (lValMin And ValNum < ValMin - Math.Abs(ValMin) * DeltaEps) Then
             ValideSaisieTextBox = -3
             Exit Function
         End If
@@ -1089,7 +1089,8 @@ Module Mod_Outils
         ValNum = CInt(TempChaine)
 
         ' Integer limits get a fixed 1% margin: ValMin 100 accepts 99, and ValMax 200 accepts 202.
-        If (lValMin And ValNum < ValMin * 0.99) Then
+        ' For a negative ValMin the margin is taken on its magnitude, as in ValideSaisieTextBox.
+        If (lValMin And ValNum < ValMin - Math.Abs(ValMin) * 0.01) Then
             ValideSaisieTextBoxInteger = -3
             Exit Function
         End If
@@ -1149,7 +1150,7 @@ Module Mod_Outils
                 ' Every later line starting with "#", including further "#BLOC" headers, is
                 ' skipped. The floor type comes from the second field of each line, not from the
                 ' block the line sits in.
-                If Not (MyLinesOfFile.Lines.Item(i).Trim.Substring(0, 1) = "#") Then
+                If Not MyLinesOfFile.Lines.Item(i).Trim.StartsWith("#") Then
 
                     indice = MyLinesOfFile.Lines.Item(i).IndexOf("=")
                     If indice >= 0 Then
@@ -1192,10 +1193,10 @@ Module Mod_Outils
                             ' entry. Its type, dSlabMin and VConfSlabMin stay those of its first
                             ' line. SaveBaseBacs writes one line per variant and relies on this
                             ' merge.
-                            If BacsAcier.ContainsKey(Label) Then
-                                BacsAcier(Label).AddVariante(Epaisseur, Mslab)
+                            If MyBacs.ContainsKey(Label) Then
+                                MyBacs(Label).AddVariante(Epaisseur, Mslab)
                             Else
-                                BacsAcier.Add(Label, New Cls_Bac(Type, Label, Epaisseur, Mslab, dSlabMin, VConfSlabMin))
+                                MyBacs.Add(Label, New Cls_Bac(Type, Label, Epaisseur, Mslab, dSlabMin, VConfSlabMin))
                             End If
                         End If
                     End If
