@@ -84,8 +84,9 @@ Module Mod_Style
         ' The band is filled after the frame lines so it covers the top edge. The title must be
         ' drawn after the band, or the band would hide it.
         MyGr.FillRectangle(MySBrush, tborduref, tborduref, sWI - 2 * tborduref, hEntete)
-        MyGr.DrawString(Titre, MyFont, New SolidBrush(Color.White), xText, yText)
+        MyGr.DrawString(Titre, MyFont, Brushes.White, xText, yText)
         MySBrush.Dispose()
+        MyFont.Dispose()
 
         Mypen.Dispose()
     End Sub
@@ -121,7 +122,9 @@ Module Mod_Style
             ' The square is sHi - 1 wide so DrawRectangle's right and bottom edges stay inside the
             ' sHi band. It is drawn before the sign so the sign lies on top.
             Dim MyRect As New Rectangle((sWi - sHi), 0, sHi - 1, sHi - 1)
-            MyGr.FillRectangle(New SolidBrush(ClrBtnTouched), MyRect)
+            Using TouchedBrush As New SolidBrush(ClrBtnTouched)
+                MyGr.FillRectangle(TouchedBrush, MyRect)
+            End Using
             MyGr.DrawRectangle(Pens.Black, MyRect)
         End If
 
@@ -237,7 +240,9 @@ Module Mod_Style
             Else
                 MyRect = New Rectangle((sWi - sHi), 0, sHi - 1, sHi - 1)
             End If
-            MyGr.FillRectangle(New SolidBrush(ClrBtnTouched), MyRect)
+            Using TouchedBrush As New SolidBrush(ClrBtnTouched)
+                MyGr.FillRectangle(TouchedBrush, MyRect)
+            End Using
             MyGr.DrawRectangle(Pens.Black, MyRect)
         End If
 
