@@ -42,10 +42,10 @@ Partial Module Mod_NoteDeCalcul
             ' This holds only the current month's clamped flat-roof value and is overwritten each
             ' time round. It is not a total.
             Qtr_roofcool = Math.Max(0, MyBat.UsePhase.ResultCooling.Qtr_roof(i))
-            ' Each month the roof column adds the larger of the clamped flat-roof value and the
+            ' Each month the roof column adds the clamped flat-roof value and the clamped
             ' pitched-roof value. A flat roof of -3 with a pitched roof of 5 adds 5. A flat roof
-            ' of 4 with a pitched roof of 2 adds 4. The monthly amount added is never negative.
-            Qtr_pitchedroofcool += Math.Max(Qtr_roofcool, MyBat.UsePhase.ResultCooling.Qtr_pitchedroof(i))
+            ' of 4 with a pitched roof of 2 adds 6. The monthly amount added is never negative.
+            Qtr_pitchedroofcool += Qtr_roofcool + Math.Max(0, MyBat.UsePhase.ResultCooling.Qtr_pitchedroof(i))
             Qtr_groundcool += Math.Max(0, MyBat.UsePhase.ResultCooling.Qtr_ground(i))
             ' The total column is summed from Qtr itself, not from the five element columns, so it
             ' need not equal their sum.
