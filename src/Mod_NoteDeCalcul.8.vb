@@ -42,7 +42,7 @@ Partial Module Mod_NoteDeCalcul
         AddLigneNDC("\TABLEAU 5")
         ' The 7 is the column count. It must match the seven entries of TabLargeurCellule if a
         ' column is added or removed.
-        InitialiseLigne(7, HLIGNETABLE, 80, False, False, False)
+        InitialiseLigne(7, HLIGNETABLE, TotalLargeur, False, False, False)
 
         'Titre modules, unité et total par note de calcul'
         AddCellule(TabLargeurCellule(0), 0, PositionTexteInCell.Centre, "")
