@@ -70,6 +70,16 @@ Public Class EditeBaseBacsTests
         Dim Avant As String = Locale.Bac.Label
         Dim Editer = Programme.Methode("Frm_Main", "MnuEditDataBase_Click")
         Try
+            ' OK with nothing changed closes the editor.
+            Dim Ferme As Boolean = False
+            DemarrageTests.Repondre(Of Frm_EditeBaseBacs)(Sub(F)
+                                                              F.cmd_Valider.PerformClick()
+                                                              Ferme = F.DialogResult <> DialogResult.None OrElse Not F.Visible
+                                                              If Not Ferme Then F.cmd_Annuler.PerformClick()
+                                                          End Sub)
+            Editer.Invoke(Principale, {Principale, EventArgs.Empty})
+            Assert.True(Ferme)
+
             ' A sheet picked on the Floors panel, not yet stored, is shown again after the editor.
             Principale.Cmb_SteelDeckA.Text = "Trapezoidal_80"
             Dim Masse As Double = BacsAcier("Trapezoidal_80").mSurf(0)

@@ -13,11 +13,20 @@ Public Class RapportTests
         Programme.Demarre()
         tabStructures(0).IDLabel = "Hall essai"
         tabStructures(0).Longueur = 37.5
+        Dim Usage As Boolean = tabStructures(0).UsePhaseON
+        tabStructures(0).UsePhaseON = True
+        tabStructures(0).UsePhase.Data.Aslopedroof = 100
         Mod_NoteDeCalcul.AAA_EditionNOTEdeCALCUL(False)
+        tabStructures(0).UsePhaseON = Usage
+        tabStructures(0).UsePhase.Data.Aslopedroof = 0
         Dim Lignes As New List(Of String)
         MyNote.EcrireNote(Lignes)
 
         Assert.Contains(Lignes, Function(L) L.Contains("Hall essai"))
+        ' The heating table's roof column adds the flat and the pitched roof losses of each month.
+        Dim Chauffage = tabStructures(0).UsePhase.ResultHeating
+        Dim Toit As Double = Enumerable.Range(1, 12).Sum(Function(m) Math.Max(0.0, Chauffage.Qtr_roof(m)) + Math.Max(0.0, Chauffage.Qtr_pitchedroof(m)))
+        Assert.Contains(Lignes, Function(L) L.Contains(Format(Toit, "####0.0")))
         Assert.Contains(Lignes, Function(L) L.Contains(Mod_Outils.GetStringInUnit(37.5, Mod_Outils.Enu_TypeVariable.Longueur, 4, 1, True, True)))
         ' Every page draws, its tables and charts included.
         Using Page As New Drawing.Bitmap(850, 1202), MyGr As Drawing.Graphics = Drawing.Graphics.FromImage(Page)

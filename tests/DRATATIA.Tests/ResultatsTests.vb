@@ -64,6 +64,13 @@ Public Class ResultatsTests
         Assert.True(ModuleA > 0)
         Assert.True(Pont.GetImpact(Enu_TypeImpact.GWP2, Enu_Phase.ModuleA) > ModuleA)
         Assert.True(Pont.GetImpact(Enu_TypeImpact.GWP2, Enu_Phase.ModuleD) < 0)
+
+        ' Without steel profiles or other sections, their lines of module A are 0.
+        Pont.mBrSteelProfiles = 0
+        Pont.mBrSteelOSections = 0
+        Pont.GetImpact(Enu_TypeImpact.GWP2, Enu_Phase.ModuleA)
+        Assert.Equal(0.0, Pont.ListImpact(Enu_TypeImpact.GWP2).ResBrModuleA.SteelProfiles)
+        Assert.Equal(0.0, Pont.ListImpact(Enu_TypeImpact.GWP2).ResBrModuleA.SteelOtherSections)
     End Sub
 
     <Theory>

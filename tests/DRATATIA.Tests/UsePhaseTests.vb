@@ -29,4 +29,17 @@ Public Class UsePhaseTests
         Assert.True(S.GetImpact(Enu_TypeImpact.GWP2, Enu_Phase.ModuleB) > 0)
     End Sub
 
+    <Fact>
+    Public Sub LesPartsCuisineEtAutresRestentAuTotalDe100()
+        Dim Principale As Frm_Main = ResultatsTests.Fenetre()
+        Dim Data As Class_Data = tabStructures(0).UsePhase.Data
+        Dim Cuisine As Double = Data.AkitchenPercentage
+
+        ' A kitchen share above 100 is refused; the shares stay as they were.
+        Principale.txt_Akitch.Text = "150"
+        Assert.Equal(Cuisine, Data.AkitchenPercentage)
+        Assert.Equal(100.0, Data.AkitchenPercentage + Data.AotherconditionedareaPercentage)
+        Principale.txt_Akitch.Text = CStr(Cuisine)
+    End Sub
+
 End Class
