@@ -905,7 +905,7 @@ Public Class Frm_EditeBaseBacs
     Private Sub cmd_Valider_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmd_Valider.Click
         If ValideSaisies() Then
             ' BacsAcier is replaced before the question is asked, so answering No or Cancel still
-            ' leaves the edited catalogue in memory. Only Yes writes it to FileLogciel.Bacs.
+            ' leaves the edited catalogue in memory. Only Yes writes it to FileLogiciel.Bacs.
             TransfertSaisie()
             If lModif Then
                 Dim dr As DialogResult
