@@ -52,9 +52,10 @@ Public Class EditeBaseBacsTests
 
     ''' <summary>
     ''' In the open editor, clicks the input zone of type Zone of the sheet Cle, as a user does, and
-    ''' types Texte.
+    ''' types Texte. The grid is painted first, as the zones take their place when drawn.
     ''' </summary>
     Private Shared Sub Saisit(ByVal Frm As Frm_EditeBaseBacs, ByVal Cle As String, ByVal Zone As Enu_TypeZoneSaisie, ByVal Texte As String)
+        Frm.Pan_Work.Refresh()
         Dim Cellules = CType(Frm.GetType.GetField("MyCells", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Frm), List(Of Cls_Cellule))
         Dim Zones = Function(c As Cls_Cellule) Enumerable.Range(0, CType(GetType(Cls_Cellule).GetField("Zones", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(c), IList).Count).Where(Function(z) c.ZoneType(z) = Zone)
         Dim Cellule As Cls_Cellule = Cellules.First(Function(c) c.IndexBac = Cle AndAlso Zones(c).Any)
