@@ -180,7 +180,7 @@ Public Class Frm_Juridique
                 'Il ne peut pas y avoir d'erreur a cause du replace lors de la mise en ini de la chaine
 
                 'On récupère la chaine et la valeur du test
-                MyParam = MyReturn(1).PadRight(4).Substring(0, 4).ToUpper
+                MyParam = MyReturn(1).Substring(0, Math.Min(4, MyReturn(1).Length)).ToUpper
                 If MyNumberOfParam > 1 Then MyVal = MyReturn(2).ToUpper Else MyVal = ""
 
                 ' Only the first four letters of the key are compared, upper-cased.

@@ -25,15 +25,11 @@ Public Class Frm_OptionsParametersConfiguration
         Else
             Opt_File.Checked = True    'Parametres proposés par l'utilisateur
         End If
-        If MyPenBord IsNot Nothing Then MyPenBord.Dispose()
         MyPenBord = New System.Drawing.Pen(Color.Gray)
     End Sub
 
     Private Sub Frm_OptionsParametersConfiguration_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Disposed
-        If MyPenBord IsNot Nothing Then
-            MyPenBord.Dispose()
-            MyPenBord = Nothing
-        End If
+        If MyPenBord IsNot Nothing Then MyPenBord.Dispose()
     End Sub
 
     Private Sub GestionLangues()
