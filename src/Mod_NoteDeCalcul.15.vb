@@ -106,7 +106,7 @@ Partial Module Mod_NoteDeCalcul
         InitialiseLigne(3, HLIGNETABLE, LargeurTab, False, False, False)
         ' The label and value are joined with three spaces and the value is printed with ToString.
         ' It is not rounded like the "####0.0" cells.
-        AddCellule(ListeLargeur(0) * 2, 15, PositionTexteInCell.Centre, Bloc.Item("ETQETA") & "   " & MyBat.UsePhase.Data.etacoolingefficiency_system.ToString)
+        AddCellule(ListeLargeur(0) * 2, 15, PositionTexteInCell.Centre, Bloc.Item("ETQETA") & "   " & MyBat.UsePhase.Data.etaDHWefficiency.ToString)
         AddCellule(ListeLargeur(0) * 1, 15, PositionTexteInCell.Centre, Format(MyBat.UsePhase.QDHW_delivered / MyBat.UsePhase.Data.Aconditionedarea, "####0.0"))
         AddCellule(ListeLargeur(0) * 2, 15, PositionTexteInCell.Centre, Bloc.Item("ETQKWHM2YEAR"))
         InitialiseLigne(3, HLIGNETABLE, LargeurTab, False, False, False)
@@ -116,7 +116,7 @@ Partial Module Mod_NoteDeCalcul
         AddCellule(ListeLargeur(0) * 1, 15, PositionTexteInCell.Centre, Format(MyBat.UsePhase.QDHW_prim, "####0.0"))
         AddCellule(ListeLargeur(0) * 2, 15, PositionTexteInCell.Centre, Bloc.Item("ETQKGOEYEAR"))
         InitialiseLigne(3, HLIGNETABLE, LargeurTab, False, False, False)
-        AddCellule(ListeLargeur(0) * 2, 15, PositionTexteInCell.Centre, Bloc.Item("ETQFCONV") & "   " & MyBat.UsePhase.Data.kenergyCoolingValue.ToString)
+        AddCellule(ListeLargeur(0) * 2, 15, PositionTexteInCell.Centre, Bloc.Item("ETQFCONV") & "   " & MyBat.UsePhase.Data.kenergyDHWValue.ToString)
         AddCellule(ListeLargeur(0) * 1, 15, PositionTexteInCell.Centre, Format(MyBat.UsePhase.QDHW_prim / MyBat.UsePhase.Data.Aconditionedarea, "####0.0"))
         AddCellule(ListeLargeur(0) * 2, 15, PositionTexteInCell.Centre, Bloc.Item("ETQKGOEM2YEAR"))
         FinTableau()

@@ -16,9 +16,17 @@ Public Class RapportTests
         Dim Usage As Boolean = tabStructures(0).UsePhaseON
         tabStructures(0).UsePhaseON = True
         tabStructures(0).UsePhase.Data.Aslopedroof = 100
+        ' A hot water system and energy whose efficiency and factor differ from the cooling ones.
+        Dim Data As Class_Data = tabStructures(0).UsePhase.Data
+        Dim ECS As Class_Data.DHWSystem = Data.etaTypeDHW, EnergieECS As Class_Data.EnergyType = Data.kenergytype_DHW
+        Data.etaTypeDHW = Class_Data.DHWSystem.GasStorageHeater
+        Data.kenergytype_DHW = Class_Data.EnergyType.NoEnergy
         Mod_NoteDeCalcul.AAA_EditionNOTEdeCALCUL(False)
+        Dim Rendement As String = "   " & Data.etaDHWefficiency.ToString & vbTab, Facteur As String = "   " & Data.kenergyDHWValue.ToString & vbTab
         tabStructures(0).UsePhaseON = Usage
         tabStructures(0).UsePhase.Data.Aslopedroof = 0
+        Data.etaTypeDHW = ECS
+        Data.kenergytype_DHW = EnergieECS
         Dim Lignes As New List(Of String)
         MyNote.EcrireNote(Lignes)
 
@@ -27,6 +35,9 @@ Public Class RapportTests
         Dim Chauffage = tabStructures(0).UsePhase.ResultHeating
         Dim Toit As Double = Enumerable.Range(1, 12).Sum(Function(m) Math.Max(0.0, Chauffage.Qtr_roof(m)) + Math.Max(0.0, Chauffage.Qtr_pitchedroof(m)))
         Assert.Contains(Lignes, Function(L) L.Contains(Format(Toit, "####0.0")))
+        ' The hot water table gives the hot water system's efficiency and conversion factor.
+        Assert.Contains(Lignes, Function(L) L.Contains(Rendement))
+        Assert.Contains(Lignes, Function(L) L.Contains(Facteur))
         Assert.Contains(Lignes, Function(L) L.Contains(Mod_Outils.GetStringInUnit(37.5, Mod_Outils.Enu_TypeVariable.Longueur, 4, 1, True, True)))
         ' Every page draws, its tables and charts included.
         Using Page As New Drawing.Bitmap(850, 1202), MyGr As Drawing.Graphics = Drawing.Graphics.FromImage(Page)
