@@ -59,7 +59,7 @@ Partial Public Class Frm_Main
     'Couleur utlisée pour les boutons actifs ou survolés
 
 #Region "Gestion des actions panels EnerSimPRO"
-    Private Sub txt_NbDayWorking_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txt_NbDayWorkingheating.TextChanged
+    Private Sub txt_NbDayWorking_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txt_NbDayWorkingheating.TextChanged, txt_NbDayworkingcooling.TextChanged
         ' lBuild is set while the form fills its own fields, so text put in by code is neither
         ' validated nor copied into tabStructures(0).
         If lBuild = True Then Exit Sub

@@ -42,4 +42,15 @@ Public Class UsePhaseTests
         Principale.txt_Akitch.Text = CStr(Cuisine)
     End Sub
 
+    <Fact>
+    Public Sub LesJoursDeClimatisationSontGardes()
+        Dim Principale As Frm_Main = ResultatsTests.Fenetre()
+        Dim Data As Class_Data = tabStructures(0).UsePhase.Data
+        Dim Jours As Double = Data.NbDayworking_cooling
+
+        Principale.txt_NbDayworkingcooling.Text = "3"
+        Assert.Equal(3.0, Data.NbDayworking_cooling)
+        Principale.txt_NbDayworkingcooling.Text = CStr(Jours)
+    End Sub
+
 End Class
