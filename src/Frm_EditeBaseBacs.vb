@@ -876,7 +876,7 @@ Public Class Frm_EditeBaseBacs
                 Dim newValue As String = txt_Saisie.Text
                 Dim Nvv As Double
                 If ValideSaisieTextBox(newValue, True, 0, False, 0, 0.0001, Nvv) = 0 Then
-                    MyBacs(IndexBac).vConSlabMin = Nvv
+                    MyBacs(IndexBac).vConSlabMin = Nvv * (kUnitLongueur(indUnitLongueur) ^ 3)
                     MyCells(IndexCellSaisie).SetTextZone(IndexZoneSaisie, newValue, ColorOK)
                     txt_Saisie.ForeColor = ColorOK
                     lModif = True
